@@ -1,0 +1,24 @@
+Imports it.zenvozo.base
+
+Public Class FrmRtfRep
+    Inherits FrmMyRtfRep
+
+    Public Sub New()
+
+        ' Chiamata richiesta da Progettazione Windows Form.
+        InitializeComponent()
+
+        ' Aggiungere le eventuali istruzioni di inizializzazione dopo la chiamata a InitializeComponent().
+        Inizializza(Me)
+
+        txtPag.BackColor = ZenvozoGraf.colEureka
+    End Sub
+
+    Public Overrides Sub BtnChiudi_Click(sender As Object, e As EventArgs) Handles btnChiudi.Click
+        Me.Close()
+        ' Closing this window also clears the selection in the main project tree.
+        FrmMainEureka.TrvProg.SelectedNode = Nothing
+    End Sub
+
+
+End Class
