@@ -106,7 +106,7 @@ Public Class ClsPonteTermico
             Return Prog.PsiLim(BposIso)(Math.Abs(categoriePonti(Cat).Item2) - 1, Asc(Prog.Clima.ZC) - &H41)
         End Get
     End Property
-    Public Function Clone() As ClsPonteTermico Implements IPon.Clone
+    Public Function Clone() As ClsInvolucro Implements IPon.Clone
         Return CType(CreaCopia(), ClsPonteTermico)
     End Function
     Public Property Cat As String

@@ -101,7 +101,7 @@ Public Class FrmClimaExt
         'imposto il combo della provincia di riferimento
         Dim dtProv As New DataTable
         Dim sql As String = "SELECT P.sigla, P.prov, (P.sigla & ' - ' & P.prov) AS testo FROM prov P INNER JOIN confProv C ON P.sigla=C.siglaConf WHERE C.sigla=@sigla ORDER BY P.sigla"
-        Using da As New System.Data.OleDb.OleDbDataAdapter(sql, Prog.Clima.ConnCli)
+        Using da As New OleDb.OleDbDataAdapter(sql, Prog.Clima.ConnCli)
             da.SelectCommand.Parameters.AddWithValue("@sigla", Prog.Clima.Sigla)
             da.Fill(dtProv)
         End Using

@@ -1,4 +1,16 @@
-Module modGraf
+Public Module ZenvozoGraf
+    'colori degli elementi (opachi, trasparenti, ponti termici) e del programma
+    Public ReadOnly colPan As Color = Color.FromArgb(230, 160, 90)
+    Public ReadOnly colApollo As Color = Color.FromArgb(120, 180, 230)
+    Public ReadOnly colIris As Color = Color.FromArgb(170, 120, 200)
+    Public ReadOnly colEureka As Color = Color.FromArgb(250, 200, 60)
+
+    ''' <summary>
+    ''' Barra dell'H di un elemento (proprieta' Ht e ColoreZENVOZO dell'elemento) in scala su Hmax.
+    ''' </summary>
+    Public Function GrafH(ByVal el As Object, ByVal Hmax As Double) As Image
+        Return GrafH(el.Ht, Hmax, el.ColoreZENVOZO, 104)
+    End Function
 
     Function GrafH(ByVal H As Double, ByVal Hmax As Double, ByVal col As Color, ByVal width As Integer) As Image
         Dim Bm As Bitmap
