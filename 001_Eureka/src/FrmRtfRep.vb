@@ -3,7 +3,7 @@ Imports it.zenvozo.base
 Public Class FrmRtfRep
     Inherits FrmMyRtfRep
 
-    Public Sub New()
+    Public Sub New(colore As Color)
 
         ' Chiamata richiesta da Progettazione Windows Form.
         InitializeComponent()
@@ -11,7 +11,7 @@ Public Class FrmRtfRep
         ' Aggiungere le eventuali istruzioni di inizializzazione dopo la chiamata a InitializeComponent().
         Inizializza(Me)
 
-        txtPag.BackColor = ZenvozoGraf.colEureka
+        txtPag.BackColor = colore
     End Sub
 
     Public Overrides Sub BtnChiudi_Click(sender As Object, e As EventArgs) Handles btnChiudi.Click

@@ -2,6 +2,9 @@ Imports it.zenvozo.base
 Imports System.Linq.Enumerable
 
 Module ModEureka
+    'colore del programma
+    Public ReadOnly applCol As Color = ZenvozoGraf.colEureka
+
     Public Property Prog As ClsProgEureka
         Get
             ' The cast throws if the shared project is not a ClsProgEureka.
