@@ -96,6 +96,9 @@ Public Class FrmClimaExt
         cboComune.ValueMember = "ID"
         cboComune.DataSource = dt
         AddHandler cboComune.SelectedIndexChanged, AddressOf CboComune_SelectedIndexChanged
+        ' Binding selects the first row, so the selection is cleared first: the found row then
+        ' always changes the index and loads the municipality.
+        cboComune.SelectedIndex = -1
         cboComune.SelectedIndex = cboComune.FindStringExact(Prog.Clima.Comune)
 
         'imposto il combo della provincia di riferimento
