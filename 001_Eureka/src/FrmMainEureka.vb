@@ -11,6 +11,7 @@ Public Class FrmMainEureka
         With TrvProg.Nodes.Add("ndProg", "Progetto").Nodes
             .Add("ndDatiEdif", "Dati dell'edificio")
             .Add("ndClima", "Località e clima")
+            .Add("ndElementi", "Elementi disperdenti")
             .Add("ndStrutture", "Strutture")
             .Add("ndGruppi", "Raggruppamenti")
         End With
@@ -53,12 +54,18 @@ Public Class FrmMainEureka
 
     Private Sub TrvProg_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles TrvProg.AfterSelect
         Dim frm As Form
+        Dim indice As Integer = e.Node.Index
         Select Case e.Node.Name
             Case "ndDatiEdif" : frm = FrmDatiEdif
             Case "ndClima" : frm = FrmClimaExt
+            Case "ndElementi" : frm = FrmElementi
             Case "ndStrutture" : frm = FrmStrutture
             Case "ndGruppi" : frm = FrmGruppi
-            Case Else : Return
+            Case Else
+                If e.Node.Parent Is Nothing OrElse e.Node.Parent.Name <> "ndStrutture" Then Return
+                ' il nodo di una struttura apre il suo editor
+                BeginInvoke(Sub() Mostra(New FrmStruttura(indice)))
+                Return
         End Select
         ' La schermata si apre dopo l'evento, che puo' venire da un'altra schermata (FrmStrutture).
         BeginInvoke(Sub() Mostra(frm))

@@ -30,4 +30,11 @@ Public Module Progetto
         Return g
     End Function
 
+    ' La finestra principale (istanza predefinita, creata da Inizializza) si chiude: altri test
+    ' la vogliono nuova, con il proprio progetto.
+    Public Sub Chiudi(principale As Form)
+        principale.Close()
+        principale.Dispose()
+    End Sub
+
 End Module
