@@ -9,7 +9,7 @@ Public Class FrmRtfRep
         InitializeComponent()
 
         ' Aggiungere le eventuali istruzioni di inizializzazione dopo la chiamata a InitializeComponent().
-        Inizializza(Me)
+        Prog.ColForm(Me)
 
         txtPag.BackColor = colore
     End Sub

@@ -22,4 +22,31 @@ Public Class RelazioneTest
         Assert.Contains("\pict", rtf)
     End Sub
 
+    <Fact>
+    Public Sub IlPulsanteRelazioneMostraIlDocumento()
+        Dim p = Progetto.Nuovo(ClsProg.TipoIntervento.Ristrutturazione2, 2)
+        p.Strutture.Add(Progetto.Parete("Parete nord"))
+        Dim gr As New ClsGruppo(0) With {.Descr = "Gruppo", .bRel = True}
+        gr.Bcalc(0) = True
+        p.Gruppi.Add(gr)
+        Dim pagine As String = ""
+        Using frm As New FrmGruppi
+            Dim principale = frm.MdiParent
+            principale.Show()
+            frm.Show()
+            Using t As New Timer With {.Interval = 300}
+                AddHandler t.Tick, Sub()
+                                       Dim rep = Application.OpenForms.OfType(Of FrmRtfRep).FirstOrDefault
+                                       If rep Is Nothing Then Return
+                                       pagine = rep.Controls.Find("txtPag", True)(0).Text
+                                       rep.Close()
+                                   End Sub
+                t.Start()
+                CType(frm.Controls.Find("btnRel", True)(0), Button).PerformClick()
+            End Using
+            Chiudi(principale)
+        End Using
+        Assert.True(CInt(pagine) >= 2)
+    End Sub
+
 End Class
