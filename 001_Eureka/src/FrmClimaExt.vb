@@ -63,7 +63,7 @@ Public Class FrmClimaExt
             'valore del comune
             Me.cboComune.SelectedValue = c.ID
             'provincia di riferimento
-            Me.cboProv2.SelectedItem = Me.cboProv2.FindString(c.Sigla)
+            Me.cboProv2.SelectedIndex = Me.cboProv2.FindString(c.SiglaRif)
         End If
 
         bSyncing = False

@@ -1,5 +1,6 @@
 ' Stand-in for System.Data.OleDb.OleDbDataReader (Access OLE DB provider), which Mono lacks;
-' it reads the rows of a SQLite reader. A column that is not there throws, as with OLE DB.
+' it reads the rows of a SQLite reader. A column that is not there throws, as with OLE DB, and
+' SQLite's 64-bit integers come as Int32, the type of Access's Long Integer.
 Imports System.Data.SQLite
 
 Namespace OleDb
@@ -36,13 +37,13 @@ Namespace OleDb
 
         Default Public Overrides ReadOnly Property Item(name As String) As Object
             Get
-                Return mDR.GetValue(GetOrdinal(name))
+                Return GetValue(GetOrdinal(name))
             End Get
         End Property
 
         Default Public Overrides ReadOnly Property Item(ordinal As Integer) As Object
             Get
-                Return mDR.GetValue(ordinal)
+                Return GetValue(ordinal)
             End Get
         End Property
 
@@ -97,15 +98,21 @@ Namespace OleDb
         End Function
 
         Public Overrides Function GetFieldType(ordinal As Integer) As Type
-            Return mDR.GetFieldType(ordinal)
+            Dim t = mDR.GetFieldType(ordinal)
+            Return If(t Is GetType(Long), GetType(Integer), t)
         End Function
 
         Public Overrides Function GetValue(ordinal As Integer) As Object
-            Return mDR.GetValue(ordinal)
+            Dim v = mDR.GetValue(ordinal)
+            Return If(TypeOf v Is Long, CInt(v), v)
         End Function
 
         Public Overrides Function GetValues(values() As Object) As Integer
-            Return mDR.GetValues(values)
+            Dim n = Math.Min(values.Length, FieldCount)
+            For i = 0 To n - 1
+                values(i) = GetValue(i)
+            Next
+            Return n
         End Function
 
         Public Overrides Function IsDBNull(ordinal As Integer) As Boolean
