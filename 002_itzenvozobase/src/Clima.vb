@@ -35,7 +35,7 @@ Public Class Clima
 
     Public Sub New()
         For m = 0 To 12
-            mMesi.Add(New MeseClima(m, NomiMesi(m)))
+            mMesi.Add(New MeseClima(NomiMesi(m)))
         Next
         SvuotaRif()
         ConnCli = New OleDb.OleDbConnection(StringaConn(TipoConn.Locale, percorsoAppl & "\PROG\clima.mdb", ""))
@@ -191,15 +191,6 @@ Public Class Clima
     End Property
 
     ''' <summary>
-    ''' Altitudine della provincia di riferimento, m (NaN se manca).
-    ''' </summary>
-    Public ReadOnly Property AltRif As Double
-        Get
-            Return mAltRif
-        End Get
-    End Property
-
-    ''' <summary>
     ''' Norma dei dati climatici: 0 = UNI 10349:1994, 1 = UNI 10349:2016.
     ''' </summary>
     Public Property IndNorma As Byte
@@ -257,15 +248,6 @@ Public Class Clima
 #End Region
 
 #Region "Risultati"
-
-    ''' <summary>
-    ''' Gradi giorno del comune secondo il DPR 412/93 (0 senza comune).
-    ''' </summary>
-    Public ReadOnly Property GGDpr As Double
-        Get
-            Return mGGdpr
-        End Get
-    End Property
 
     ''' <summary>
     ''' Gradi giorno: del DPR 412/93 (IndGG = 0) o, con IndGG = 1, somma di (20 - Te) sui giorni
@@ -398,16 +380,14 @@ Public Class Clima
 End Class
 
 ''' <summary>
-''' Dati di un mese (Mese 1-12) o, nella voce 0 di Clima.Mesi, dell'anno.
+''' Dati di un mese o, nella voce 0 di Clima.Mesi, dell'anno.
 ''' </summary>
 Public Class MeseClima
 
-    Public Sub New(mese As Integer, nome As String)
-        Me.Mese = mese
+    Public Sub New(nome As String)
         Me.Nome = nome
     End Sub
 
-    Public ReadOnly Property Mese As Integer
     Public ReadOnly Property Nome As String
 
     ''' <summary>

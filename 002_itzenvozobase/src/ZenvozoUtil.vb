@@ -14,13 +14,6 @@ Public Module ZenvozoUtil
     End Function
 
     ''' <summary>
-    ''' Testo del numero con il punto decimale, per le istruzioni SQL.
-    ''' </summary>
-    Public Function VirgPunto(numero As Double) As String
-        Return numero.ToString(CultureInfo.InvariantCulture)
-    End Function
-
-    ''' <summary>
     ''' Filtro dei tasti per i numeri interi: restituisce il tasto, o Chr(0) per scartarlo.
     ''' </summary>
     Public Function Interi(tasto As Char) As Char
