@@ -19,12 +19,6 @@ Public Class FrmMyRtfRep
     ''' </summary>
     Public CallChiudi As Action
 
-    Public Sub New()
-        InitializeComponent()
-        'le finestre derivate collegano il pulsante con Handles: qui solo per la finestra base
-        If Me.GetType Is GetType(FrmMyRtfRep) Then AddHandler btnChiudi.Click, AddressOf BtnChiudi_Click
-    End Sub
-
     Public Overridable Sub BtnChiudi_Click(sender As Object, e As EventArgs)
         Me.Close()
     End Sub
