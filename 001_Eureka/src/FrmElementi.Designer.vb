@@ -29,9 +29,6 @@ Partial Class FrmElementi
         Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle6 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle7 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Dim DataGridViewCellStyle8 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Dim DataGridViewCellStyle9 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Dim DataGridViewCellStyle10 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.LblTitolo = New System.Windows.Forms.Label()
         Me.BtnInfo = New System.Windows.Forms.Button()
         Me.TabElementi = New System.Windows.Forms.TabControl()
@@ -41,14 +38,12 @@ Partial Class FrmElementi
         Me.colOpaDescr = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colOpaOrient = New System.Windows.Forms.DataGridViewComboBoxColumn()
         Me.colOpaU = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.colOpaElim = New System.Windows.Forms.DataGridViewButtonColumn()
         Me.TabFin = New System.Windows.Forms.TabPage()
         Me.BtnCatFin = New System.Windows.Forms.Button()
         Me.GrdFin = New System.Windows.Forms.DataGridView()
         Me.colFinDescr = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colFinUw = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colFinAw = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.colFinElim = New System.Windows.Forms.DataGridViewButtonColumn()
         Me.TabPon = New System.Windows.Forms.TabPage()
         Me.BtnCatPon = New System.Windows.Forms.Button()
         Me.RdbInt = New System.Windows.Forms.RadioButton()
@@ -59,7 +54,6 @@ Partial Class FrmElementi
         Me.colPonBpos = New System.Windows.Forms.DataGridViewComboBoxColumn()
         Me.colPonPsiI = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colPonPsiE = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.colPonElim = New System.Windows.Forms.DataGridViewButtonColumn()
         Me.GrpImp = New System.Windows.Forms.GroupBox()
         Me.grdImp = New System.Windows.Forms.DataGridView()
         Me.colImpChk = New System.Windows.Forms.DataGridViewCheckBoxColumn()
@@ -142,7 +136,7 @@ Partial Class FrmElementi
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.GrdOpa.ColumnHeadersHeight = 40
         Me.GrdOpa.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.GrdOpa.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colOpaDescr, Me.colOpaOrient, Me.colOpaU, Me.colOpaElim})
+        Me.GrdOpa.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colOpaDescr, Me.colOpaOrient, Me.colOpaU})
         Me.GrdOpa.Location = New System.Drawing.Point(6, 40)
         Me.GrdOpa.MultiSelect = False
         Me.GrdOpa.Name = "GrdOpa"
@@ -176,17 +170,6 @@ Partial Class FrmElementi
         Me.colOpaU.Name = "colOpaU"
         Me.colOpaU.Width = 110
         '
-        'colOpaElim
-        '
-        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
-        Me.colOpaElim.DefaultCellStyle = DataGridViewCellStyle2
-        Me.colOpaElim.HeaderText = ""
-        Me.colOpaElim.Name = "colOpaElim"
-        Me.colOpaElim.ReadOnly = True
-        Me.colOpaElim.Text = "Elimina"
-        Me.colOpaElim.UseColumnTextForButtonValue = True
-        Me.colOpaElim.Width = 80
-        '
         'TabFin
         '
         Me.TabFin.Controls.Add(Me.BtnCatFin)
@@ -217,7 +200,7 @@ Partial Class FrmElementi
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.GrdFin.ColumnHeadersHeight = 40
         Me.GrdFin.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.GrdFin.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colFinDescr, Me.colFinUw, Me.colFinAw, Me.colFinElim})
+        Me.GrdFin.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colFinDescr, Me.colFinUw, Me.colFinAw})
         Me.GrdFin.Location = New System.Drawing.Point(6, 40)
         Me.GrdFin.MultiSelect = False
         Me.GrdFin.Name = "GrdFin"
@@ -234,9 +217,9 @@ Partial Class FrmElementi
         '
         'colFinUw
         '
-        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        DataGridViewCellStyle3.Format = "F3"
-        Me.colFinUw.DefaultCellStyle = DataGridViewCellStyle3
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle2.Format = "F3"
+        Me.colFinUw.DefaultCellStyle = DataGridViewCellStyle2
         Me.colFinUw.DataPropertyName = "Uw"
         Me.colFinUw.HeaderText = "Uw" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "[W/m²K]"
         Me.colFinUw.Name = "colFinUw"
@@ -244,24 +227,13 @@ Partial Class FrmElementi
         '
         'colFinAw
         '
-        DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        DataGridViewCellStyle4.Format = "F2"
-        Me.colFinAw.DefaultCellStyle = DataGridViewCellStyle4
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle3.Format = "F2"
+        Me.colFinAw.DefaultCellStyle = DataGridViewCellStyle3
         Me.colFinAw.DataPropertyName = "Aw"
         Me.colFinAw.HeaderText = "Aw" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "[m²]"
         Me.colFinAw.Name = "colFinAw"
         Me.colFinAw.Width = 110
-        '
-        'colFinElim
-        '
-        DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
-        Me.colFinElim.DefaultCellStyle = DataGridViewCellStyle5
-        Me.colFinElim.HeaderText = ""
-        Me.colFinElim.Name = "colFinElim"
-        Me.colFinElim.ReadOnly = True
-        Me.colFinElim.Text = "Elimina"
-        Me.colFinElim.UseColumnTextForButtonValue = True
-        Me.colFinElim.Width = 80
         '
         'TabPon
         '
@@ -317,7 +289,7 @@ Partial Class FrmElementi
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.GrdPon.ColumnHeadersHeight = 40
         Me.GrdPon.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.GrdPon.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colPonDescr, Me.colPonCat, Me.colPonBpos, Me.colPonPsiI, Me.colPonPsiE, Me.colPonElim})
+        Me.GrdPon.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colPonDescr, Me.colPonCat, Me.colPonBpos, Me.colPonPsiI, Me.colPonPsiE})
         Me.GrdPon.Location = New System.Drawing.Point(6, 40)
         Me.GrdPon.MultiSelect = False
         Me.GrdPon.Name = "GrdPon"
@@ -351,9 +323,9 @@ Partial Class FrmElementi
         '
         'colPonPsiI
         '
-        DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        DataGridViewCellStyle6.Format = "F3"
-        Me.colPonPsiI.DefaultCellStyle = DataGridViewCellStyle6
+        DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle4.Format = "F3"
+        Me.colPonPsiI.DefaultCellStyle = DataGridViewCellStyle4
         Me.colPonPsiI.DataPropertyName = "PsiI"
         Me.colPonPsiI.HeaderText = "Ψi" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "[W/mK]"
         Me.colPonPsiI.Name = "colPonPsiI"
@@ -361,24 +333,13 @@ Partial Class FrmElementi
         '
         'colPonPsiE
         '
-        DataGridViewCellStyle7.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        DataGridViewCellStyle7.Format = "F3"
-        Me.colPonPsiE.DefaultCellStyle = DataGridViewCellStyle7
+        DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle5.Format = "F3"
+        Me.colPonPsiE.DefaultCellStyle = DataGridViewCellStyle5
         Me.colPonPsiE.DataPropertyName = "PsiE"
         Me.colPonPsiE.HeaderText = "Ψe" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "[W/mK]"
         Me.colPonPsiE.Name = "colPonPsiE"
         Me.colPonPsiE.Width = 110
-        '
-        'colPonElim
-        '
-        DataGridViewCellStyle8.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
-        Me.colPonElim.DefaultCellStyle = DataGridViewCellStyle8
-        Me.colPonElim.HeaderText = ""
-        Me.colPonElim.Name = "colPonElim"
-        Me.colPonElim.ReadOnly = True
-        Me.colPonElim.Text = "Elimina"
-        Me.colPonElim.UseColumnTextForButtonValue = True
-        Me.colPonElim.Width = 80
         '
         'GrpImp
         '
@@ -435,8 +396,8 @@ Partial Class FrmElementi
         '
         'colImpVal1
         '
-        DataGridViewCellStyle9.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.colImpVal1.DefaultCellStyle = DataGridViewCellStyle9
+        DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        Me.colImpVal1.DefaultCellStyle = DataGridViewCellStyle6
         Me.colImpVal1.HeaderText = ""
         Me.colImpVal1.Name = "colImpVal1"
         Me.colImpVal1.ReadOnly = True
@@ -445,8 +406,8 @@ Partial Class FrmElementi
         '
         'colImpVal2
         '
-        DataGridViewCellStyle10.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.colImpVal2.DefaultCellStyle = DataGridViewCellStyle10
+        DataGridViewCellStyle7.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        Me.colImpVal2.DefaultCellStyle = DataGridViewCellStyle7
         Me.colImpVal2.HeaderText = ""
         Me.colImpVal2.Name = "colImpVal2"
         Me.colImpVal2.ReadOnly = True
@@ -499,14 +460,12 @@ Partial Class FrmElementi
     Friend WithEvents colOpaDescr As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colOpaOrient As System.Windows.Forms.DataGridViewComboBoxColumn
     Friend WithEvents colOpaU As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents colOpaElim As System.Windows.Forms.DataGridViewButtonColumn
     Friend WithEvents TabFin As System.Windows.Forms.TabPage
     Friend WithEvents BtnCatFin As System.Windows.Forms.Button
     Friend WithEvents GrdFin As System.Windows.Forms.DataGridView
     Friend WithEvents colFinDescr As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colFinUw As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colFinAw As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents colFinElim As System.Windows.Forms.DataGridViewButtonColumn
     Friend WithEvents TabPon As System.Windows.Forms.TabPage
     Friend WithEvents BtnCatPon As System.Windows.Forms.Button
     Friend WithEvents RdbInt As System.Windows.Forms.RadioButton
@@ -517,7 +476,6 @@ Partial Class FrmElementi
     Friend WithEvents colPonBpos As System.Windows.Forms.DataGridViewComboBoxColumn
     Friend WithEvents colPonPsiI As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colPonPsiE As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents colPonElim As System.Windows.Forms.DataGridViewButtonColumn
     Friend WithEvents GrpImp As System.Windows.Forms.GroupBox
     Friend WithEvents grdImp As System.Windows.Forms.DataGridView
     Friend WithEvents colImpChk As System.Windows.Forms.DataGridViewCheckBoxColumn

@@ -27,9 +27,8 @@ Public Class FrmElementi
         For Each grd In {GrdOpa, GrdFin, GrdPon}
             grd.AutoGenerateColumns = False
         Next
-        ' Le voci sono i testi scritti da CatDescr: gli alias (riga negativa) non compaiono mai,
-        ' perche' la lettura li sostituisce con la loro categoria.
-        colPonCat.Items.AddRange(categoriePonti.Where(Function(c) c.Value.Item2 >= 0).Select(Function(c) $"{c.Key} - {c.Value.Item1}").ToArray)
+        ' Le voci sono i testi scritti da CatDescr.
+        colPonCat.Items.AddRange(categoriePonti.Select(Function(c) $"{c.Key} - {c.Value.Item1}").ToArray)
         colPonCat.Items.Add("- Altro tipo di ponte")
         Carica()
     End Sub
@@ -51,9 +50,7 @@ Public Class FrmElementi
         RdbEst.Enabled = Prog.AnnoLim <> 3
     End Sub
 
-#Disable Warning IDE1006 ' Stili di denominazione
     Private Sub FrmElementi_Activated(sender As Object, e As EventArgs) Handles Me.Activated
-#Enable Warning IDE1006 ' Stili di denominazione
         ' Il periodo dei limiti puo' essere cambiato in FrmDatiEdif.
         Carica()
     End Sub
@@ -96,17 +93,6 @@ Public Class FrmElementi
         ' Un testo che non e' tra le voci di una colonna a elenco (orientamento, categoria o
         ' posizione dell'isolante non impostati) si mostra vuoto, senza messaggio.
         e.ThrowException = False
-    End Sub
-
-    Private Sub Grd_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles GrdOpa.CellContentClick, GrdFin.CellContentClick, GrdPon.CellContentClick
-        Dim grd = DirectCast(sender, DataGridView)
-        If e.RowIndex < 0 OrElse Not TypeOf grd.Columns(e.ColumnIndex) Is DataGridViewButtonColumn Then Return
-        Dim el = DirectCast(grd.Rows(e.RowIndex).DataBoundItem, ClsElemento)
-        If MessageBox.Show($"Eliminare l'elemento '{el.Descr}'?", "Elimina", MessageBoxButtons.YesNo,
-                           MessageBoxIcon.Question) = DialogResult.Yes Then
-            ' La lista avvisa la griglia, che toglie la riga.
-            DirectCast(grd.DataSource, IList).Remove(el)
-        End If
     End Sub
 #End Region
 
