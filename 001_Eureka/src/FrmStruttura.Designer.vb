@@ -336,7 +336,7 @@ Partial Class FrmStruttura
         Me.GrdRis.ReadOnly = True
         Me.GrdRis.RowHeadersVisible = False
         Me.GrdRis.ScrollBars = System.Windows.Forms.ScrollBars.None
-        Me.GrdRis.Size = New System.Drawing.Size(925, 90)
+        Me.GrdRis.Size = New System.Drawing.Size(925, 68)
         Me.GrdRis.TabIndex = 3
         '
         'colRisDescr

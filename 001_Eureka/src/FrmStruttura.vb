@@ -28,8 +28,8 @@ Public Class FrmStruttura
             lbl.ForeColor = esito.Item2
             lbl.Font = esito.Item3
         Next
-        ' Row 0 holds the structure's values (ClsCalcolo.ScriviRiga), row 1 the limits.
-        GrdRis.Rows.Add(2)
+        ' One row, the structure's values as ClsCalcolo.ScriviRiga writes them in FrmStrutture.
+        GrdRis.Rows.Add()
         Carica()
     End Sub
 
@@ -256,25 +256,12 @@ Public Class FrmStruttura
 
 #Region "Risultati"
     ''' <summary>
-    ''' Row 0: H'T, Usc, Um and Ubonus with their verdicts; row 1: the limits they are checked
-    ''' against, "-" where no check applies or the limit is unknown (no climate zone).
+    ''' Description, H'T, Usc, Um and Ubonus with their verdicts.
     ''' </summary>
     Private Sub ScriviRisultati()
         calc.ScriviRiga(GrdRis, 0)
-        GrdRis.Rows(0).Cells(0).Value = "Progetto"
-        With GrdRis.Rows(1)
-            .Cells(0).Value = "Limite"
-            .Cells(1).Value = Limite(Prog.BH1T, calc.H1Tlim)
-            .Cells(2).Value = Limite(Prog.BUsc, calc.Ulim)
-            .Cells(3).Value = If(Prog.BptLim, Limite(True, calc.UptLim), Limite(Prog.BUpt, calc.Ulim))
-            .Cells(4).Value = Limite(True, calc.Udetr)
-        End With
         GrdRis.CurrentCell = Nothing
     End Sub
-
-    Private Shared Function Limite(bVerifica As Boolean, valore As Double) As String
-        Return If(bVerifica AndAlso Not Double.IsNaN(valore), valore.ToString("0.00"), "-")
-    End Function
 
     Private Sub GrdRis_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs) Handles GrdRis.CellPainting
         ' As FrmStrutture.GrdCalc: the value right-aligned with 50 px kept free on the right, and
