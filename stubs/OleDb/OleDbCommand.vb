@@ -11,13 +11,6 @@ Namespace OleDb
         Private mTrans As DbTransaction
         Private ReadOnly mPar As New OleDbParameterCollection
 
-        Public Sub New()
-        End Sub
-
-        Public Sub New(cmdText As String)
-            CommandText = cmdText
-        End Sub
-
         Public Sub New(cmdText As String, connection As OleDbConnection)
             CommandText = cmdText
             mConn = connection
@@ -28,15 +21,6 @@ Namespace OleDb
         Public Overrides Property CommandType As CommandType = CommandType.Text
         Public Overrides Property DesignTimeVisible As Boolean = True
         Public Overrides Property UpdatedRowSource As UpdateRowSource = UpdateRowSource.Both
-
-        Public Shadows Property Connection As OleDbConnection
-            Get
-                Return mConn
-            End Get
-            Set(value As OleDbConnection)
-                mConn = value
-            End Set
-        End Property
 
         ''' <summary>Bound by position: the Nth parameter fills the Nth placeholder, names ignored.</summary>
         Public Shadows ReadOnly Property Parameters As OleDbParameterCollection
@@ -132,34 +116,25 @@ Namespace OleDb
         End Function
 
         ''' <summary>
-        ''' Access SQL to SQLite SQL, outside quotes and [names]: the concatenation &amp; becomes ||,
-        ''' and each placeholder (? or @name) becomes @p1, @p2... in order of appearance, so a
-        ''' repeated name takes the next parameter, as with OLE DB. n is the placeholder count.
+        ''' Access SQL to SQLite SQL: the concatenation &amp; becomes ||, and each @name placeholder
+        ''' becomes @p1, @p2... in order of appearance, so a repeated name takes the next parameter,
+        ''' as with OLE DB. n is the placeholder count. No SQL of the program has &amp; or @ inside a
+        ''' quoted literal, so quotes are not looked at.
         ''' </summary>
         Friend Shared Function TraduciSql(sql As String, ByRef n As Integer) As String
             Dim sb As New Text.StringBuilder
-            Dim fine As Char = Nothing ' closing quote while inside a literal or a name
             n = 0
             Dim i = 0
             Do While i < If(sql, "").Length
                 Dim c = sql(i)
-                If fine <> Nothing Then
-                    sb.Append(c)
-                    If c = fine Then fine = Nothing
-                ElseIf c = "'"c OrElse c = """"c OrElse c = "`"c Then
-                    sb.Append(c) : fine = c
-                ElseIf c = "["c Then
-                    sb.Append(c) : fine = "]"c
-                ElseIf c = "&"c Then
+                If c = "&"c Then
                     sb.Append("||")
-                ElseIf c = "?"c OrElse (c = "@"c AndAlso i + 1 < sql.Length AndAlso (Char.IsLetterOrDigit(sql(i + 1)) OrElse sql(i + 1) = "_"c)) Then
+                ElseIf c = "@"c AndAlso i + 1 < sql.Length AndAlso (Char.IsLetterOrDigit(sql(i + 1)) OrElse sql(i + 1) = "_"c) Then
                     n += 1
                     sb.Append("@p").Append(n)
-                    If c = "@"c Then
-                        Do While i + 1 < sql.Length AndAlso (Char.IsLetterOrDigit(sql(i + 1)) OrElse sql(i + 1) = "_"c)
-                            i += 1
-                        Loop
-                    End If
+                    Do While i + 1 < sql.Length AndAlso (Char.IsLetterOrDigit(sql(i + 1)) OrElse sql(i + 1) = "_"c)
+                        i += 1
+                    Loop
                 Else
                     sb.Append(c)
                 End If

@@ -13,9 +13,6 @@ Namespace OleDb
         ' Readers still open are closed with the connection, so the file is released.
         Private ReadOnly mLettori As New List(Of OleDbDataReader)
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(connectionString As String)
             Me.ConnectionString = connectionString
         End Sub
