@@ -9,41 +9,21 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     Public Class Chart
         Inherits Control
 
-        ' Colours for points that have none.
-        Private Shared ReadOnly mTavolozza As Color() = {Color.SteelBlue, Color.Orange, Color.SeaGreen, Color.Firebrick, Color.MediumPurple, Color.Goldenrod}
-
         Public ReadOnly Property ChartAreas As New Collection(Of ChartArea)
         Public ReadOnly Property Series As New Collection(Of Series)
 
         Public Sub New()
             BackColor = Color.White
-            DoubleBuffered = True
-            ResizeRedraw = True
         End Sub
 
-        ''' <summary>The chart, Width x Height pixels, as an image in the given format.</summary>
+        ''' <summary>The chart, Width x Height pixels, as a PNG image (the only format used).</summary>
         Public Sub SaveImage(imageStream As Stream, format As ChartImageFormat)
             Using bmp As New Bitmap(Math.Max(1, Width), Math.Max(1, Height))
                 Using g = Graphics.FromImage(bmp)
                     Disegna(g, New Rectangle(0, 0, bmp.Width, bmp.Height))
                 End Using
-                bmp.Save(imageStream, FormatoImmagine(format))
+                bmp.Save(imageStream, ImageFormat.Png)
             End Using
-        End Sub
-
-        Private Shared Function FormatoImmagine(f As ChartImageFormat) As ImageFormat
-            Select Case f
-                Case ChartImageFormat.Jpeg : Return ImageFormat.Jpeg
-                Case ChartImageFormat.Bmp : Return ImageFormat.Bmp
-                Case ChartImageFormat.Tiff : Return ImageFormat.Tiff
-                Case ChartImageFormat.Gif : Return ImageFormat.Gif
-                Case Else : Return ImageFormat.Png
-            End Select
-        End Function
-
-        Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            MyBase.OnPaint(e)
-            Disegna(e.Graphics, ClientRectangle)
         End Sub
 
         ''' <summary>
@@ -76,9 +56,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             For i = 0 To s.Points.Count - 1
                 If Not valori(i) > 0 Then Continue For
                 Dim ampiezza = CSng(360 * valori(i) / totale)
-                Dim colore = s.Points(i).Color
-                If colore.IsEmpty Then colore = mTavolozza(i Mod mTavolozza.Length)
-                Using b As New SolidBrush(colore)
+                Using b As New SolidBrush(s.Points(i).Color)
                     If ampiezza >= 360 Then
                         g.FillEllipse(b, cerchio)
                     Else

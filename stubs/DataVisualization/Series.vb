@@ -11,16 +11,11 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Class
 
     Public Class DataPoint
-        Public Property XValue As Double
-        Public Property YValues As Double() = {0.0}
-        ''' <summary>Empty: the chart takes a colour from its palette.</summary>
+        Public Property YValues As Double()
         Public Property Color As Color = Color.Empty
 
-        Public Sub New()
-        End Sub
-
+        ''' <summary>The pie uses yValue only.</summary>
         Public Sub New(xValue As Double, yValue As Double)
-            Me.XValue = xValue
             YValues = {yValue}
         End Sub
     End Class

@@ -9,11 +9,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Enum
 
     Public Enum ChartImageFormat
-        Jpeg = 0
         Png = 1
-        Bmp = 2
-        Tiff = 3
-        Gif = 4
     End Enum
 
 End Namespace
