@@ -1,13 +1,13 @@
 -- Banca dati climatica di ESEMPIO (clima.mdb), non quella completa: sette capoluoghi di
 -- provincia (Milano, Torino, Roma, Napoli, Palermo, Bolzano, Cuneo), un comune ciascuno
--- (il capoluogo). Fonte delle cifre: shared/limits-facts.md.
---  - Gradi giorno e zona (DPR 412/93), altitudine e coordinate (arrotondate al primo): sez. 7.
---    GG confermati per Milano, Napoli, Palermo e Cuneo; da ricordo (non verificati) per Torino,
---    Roma e Bolzano.
---  - Temperatura esterna di progetto (UNI 5364): sez. 7, da ricordo, tranne Bolzano -15 °C
---    (valore invernale di progetto della UNI 10349:2016, stazione a 265 m).
---  - Medie mensili della temperatura esterna: solo Milano, UNI 10349:1994, da ricordo a bassa
---    affidabilita'. Per la UNI 10349:2016 si ripetono le stesse cifre (vedi sotto).
+-- (il capoluogo).
+--  - Gradi giorno del DPR 412/93 (la zona climatica la ricava la classe Clima), altitudine e
+--    coordinate (arrotondate al primo) dei capoluoghi. GG non verificati per Torino, Roma e
+--    Bolzano.
+--  - Temperatura esterna di progetto (UNI 5364): non verificata, tranne Bolzano -15 °C (valore
+--    invernale di progetto della UNI 10349:2016, stazione a 265 m).
+--  - Medie mensili della temperatura esterna: solo Milano, UNI 10349:1994, non verificate. Per
+--    la UNI 10349:2016 si ripetono le stesse cifre (vedi sotto).
 -- Mancano: tutti gli altri comuni e province; le medie mensili delle altre sei province (il
 -- programma le mostra come NaN); irradiazione solare, umidita', vento; i gradienti di
 -- altitudine per provincia (la classe Clima usa un gradiente unico).
@@ -23,15 +23,13 @@ CREATE TABLE prov (
     tProg REAL NOT NULL
 );
 
--- comuni; gg: gradi giorno del DPR 412/93; zona: zona climatica del DPR (solo come riscontro,
--- la classe la ricava dai gradi giorno); fusoOrario: ore rispetto a UTC (Italia +1)
+-- comuni; gg: gradi giorno del DPR 412/93; fusoOrario: ore rispetto a UTC (Italia +1)
 CREATE TABLE comuni (
     ID INTEGER PRIMARY KEY,
     sigla TEXT NOT NULL REFERENCES prov (sigla),
     comune TEXT NOT NULL,
     alt REAL NOT NULL,
     gg INTEGER NOT NULL,
-    zona TEXT NOT NULL,
     latGr INTEGER NOT NULL,
     latMin INTEGER NOT NULL,
     latSec INTEGER NOT NULL,
@@ -40,7 +38,6 @@ CREATE TABLE comuni (
     longSec INTEGER NOT NULL,
     fusoOrario INTEGER NOT NULL DEFAULT 1
 );
-CREATE INDEX comuni_sigla ON comuni (sigla);
 
 -- province di riferimento offerte per una provincia (la provincia stessa e' sempre offerta)
 CREATE TABLE confProv (
@@ -68,20 +65,20 @@ INSERT INTO prov (ID, sigla, prov, alt, tProg) VALUES
     (6, 'BZ', 'Bolzano', 262, -15),
     (7, 'CN', 'Cuneo', 534, -10);
 
-INSERT INTO comuni (ID, sigla, comune, alt, gg, zona, latGr, latMin, latSec, longGr, longMin, longSec, fusoOrario) VALUES
-    (1, 'MI', 'Milano', 122, 2404, 'E', 45, 28, 0, 9, 11, 0, 1),
-    (2, 'TO', 'Torino', 239, 2617, 'E', 45, 4, 0, 7, 41, 0, 1),
-    (3, 'RM', 'Roma', 20, 1415, 'D', 41, 54, 0, 12, 29, 0, 1),
-    (4, 'NA', 'Napoli', 17, 1034, 'C', 40, 50, 0, 14, 15, 0, 1),
-    (5, 'PA', 'Palermo', 14, 751, 'B', 38, 7, 0, 13, 22, 0, 1),
-    (6, 'BZ', 'Bolzano', 262, 2791, 'E', 46, 30, 0, 11, 21, 0, 1),
-    (7, 'CN', 'Cuneo', 534, 3012, 'F', 44, 23, 0, 7, 33, 0, 1);
+INSERT INTO comuni (ID, sigla, comune, alt, gg, latGr, latMin, latSec, longGr, longMin, longSec, fusoOrario) VALUES
+    (1, 'MI', 'Milano', 122, 2404, 45, 28, 0, 9, 11, 0, 1),
+    (2, 'TO', 'Torino', 239, 2617, 45, 4, 0, 7, 41, 0, 1),
+    (3, 'RM', 'Roma', 20, 1415, 41, 54, 0, 12, 29, 0, 1),
+    (4, 'NA', 'Napoli', 17, 1034, 40, 50, 0, 14, 15, 0, 1),
+    (5, 'PA', 'Palermo', 14, 751, 38, 7, 0, 13, 22, 0, 1),
+    (6, 'BZ', 'Bolzano', 262, 2791, 46, 30, 0, 11, 21, 0, 1),
+    (7, 'CN', 'Cuneo', 534, 3012, 44, 23, 0, 7, 33, 0, 1);
 
 -- Milano e' l'unica provincia con medie mensili: e' offerta come riferimento alle altre sei
 INSERT INTO confProv (sigla, siglaConf) VALUES
     ('TO', 'MI'), ('RM', 'MI'), ('NA', 'MI'), ('PA', 'MI'), ('BZ', 'MI'), ('CN', 'MI');
 
--- Milano, UNI 10349:1994 (da ricordo, bassa affidabilita')
+-- Milano, UNI 10349:1994 (cifre non verificate)
 INSERT INTO tempMesi (sigla, norma, mese, te) VALUES
     ('MI', 0, 1, 1.7), ('MI', 0, 2, 4.2), ('MI', 0, 3, 9.2), ('MI', 0, 4, 14.0),
     ('MI', 0, 5, 17.9), ('MI', 0, 6, 22.5), ('MI', 0, 7, 25.1), ('MI', 0, 8, 24.1),
