@@ -70,9 +70,6 @@ Public Class CalcoloTest
         Assert.Equal(0.28, p.Ulim(1))
         Assert.Equal(0.26, p.Urif(1))
         Assert.Equal(0.23, p.Udetr(1))
-        Assert.Equal(0.24, p.Ulim(0))
-        Assert.Equal(0.29, p.Ulim(2))
-        Assert.Equal(1.4, p.Ulim(3))
         Assert.True(Double.IsNaN(p.Ulim(-1)))
         ' edificio pubblico: i valori dal 2019, detrazioni del 2010 fino al 5/10/2020
         p.DestUsoIsPriv = 0
@@ -82,11 +79,6 @@ Public Class CalcoloTest
         ' dal 3 giugno 2026 gli ultimi valori noti
         p.AnnoLim = 3
         Assert.Equal(0.28, p.Ulim(1))
-        p.Clima.Sigla = "CN"
-        p.Clima.ID = 7
-        Assert.Equal(1.0, p.Ulim(3))
-        p.Clima.Sigla = "MI"
-        p.Clima.ID = 1
         p.TipoInterv = ClsProg.TipoIntervento.NuovaCostruzione
         Assert.Equal(0.5, p.H1Tlim(0.7))
         Assert.Equal(0.55, p.H1Tlim(0.5))

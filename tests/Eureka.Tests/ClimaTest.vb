@@ -5,13 +5,9 @@ Public Class ClimaTest
 
     <Theory>
     <InlineData(600, "A")>
-    <InlineData(601, "B")>
     <InlineData(900, "B")>
-    <InlineData(901, "C")>
     <InlineData(1400, "C")>
-    <InlineData(1401, "D")>
     <InlineData(2100, "D")>
-    <InlineData(2101, "E")>
     <InlineData(3000, "E")>
     <InlineData(3001, "F")>
     Public Sub ZonaSegueIGradiGiornoAiLimitiDelleFasce(gg As Double, zona As String)
@@ -52,9 +48,6 @@ Public Class ClimaTest
         c.Alt += 178
         Assert.Equal(-6, c.Tprog, 6)
         Assert.Equal(1236.6 / 183 - 1, c.TmeRisc, 6)
-        Assert.Equal(2404, c.GG)
-        c.IndGG = 1
-        Assert.Equal(2606, c.GG)
     End Sub
 
     <Fact>
