@@ -4,10 +4,6 @@ Imports it.zenvozo.base
 ' e provincia di riferimento del progetto, con i dati della provincia di riferimento.
 Public Class FrmClimaExtTest
 
-    Private Shared Function Testo(frm As Form, nome As String) As String
-        Return frm.Controls.Find(nome, True)(0).Text
-    End Function
-
     <Fact>
     Public Sub TornandoAllaSchermataMostraLaLocalitaDelProgetto()
         Dim p As New ClsProgEureka
@@ -15,31 +11,23 @@ Public Class FrmClimaExtTest
         p.Clima.Sigla = "CN"
         p.Clima.ID = 7
         p.Clima.SiglaRif = "MI"
-        ' ogni schermata sta nella finestra principale (istanza predefinita)
-        Dim principale As Form
-        Using frm As New FrmClimaExt
-            principale = frm.MdiParent
-        End Using
+        Dim main = Principale()
         Try
-            principale.Show()
-            Dim albero = DirectCast(principale.Controls.Find("TrvProg", True)(0), TreeView)
             For volta = 1 To 2
-                albero.SelectedNode = Nothing
-                albero.SelectedNode = albero.Nodes(0).Nodes("ndClima")
-                Application.DoEvents()
-                Dim frm = principale.MdiChildren.OfType(Of FrmClimaExt).Single
-                Assert.Equal("CN - Cuneo", Testo(frm, "cboProv"))
-                Assert.Equal("Cuneo", Testo(frm, "cboComune"))
-                Assert.Equal("MI - Milano", Testo(frm, "cboProv2"))
+                Trova(Of TreeView)(main, "TrvProg").SelectedNode = Nothing
+                Dim frm = Apri(main, Nodi(main)("ndClima"))
+                Assert.Equal("CN - Cuneo", Trova(Of ComboBox)(frm, "cboProv").Text)
+                Assert.Equal("Cuneo", Trova(Of ComboBox)(frm, "cboComune").Text)
+                Assert.Equal("MI - Milano", Trova(Of ComboBox)(frm, "cboProv2").Text)
                 ' temperatura di progetto di Milano corretta per la quota di Cuneo
-                Assert.Equal((-5 - (534 - 122) / 178).ToString("0.0"), Testo(frm, "lblTprog"))
-                Assert.Equal("3012", Testo(frm, "lblGG"))
+                Assert.Equal((-5 - (534 - 122) / 178).ToString("0.0"), Trova(Of Label)(frm, "lblTprog").Text)
+                Assert.Equal("3012", Trova(Of Label)(frm, "lblGG").Text)
                 frm.Close()
             Next
             Assert.Equal({"CN", "MI"}, {p.Clima.Sigla, p.Clima.SiglaRif})
             Assert.Equal(7, p.Clima.ID)
         Finally
-            Chiudi(principale)
+            Chiudi(main)
         End Try
     End Sub
 
