@@ -15,10 +15,6 @@ Public Class FrmStrutturaTest
         Return c
     End Function
 
-    Private Shared Function Trova(Of T As Control)(frm As Form, nome As String) As T
-        Return DirectCast(frm.Controls.Find(nome, True)(0), T)
-    End Function
-
     <Fact>
     Public Sub AggiungiOpacoDalDialogoAggiornaIRisultati()
         Dim c = Parete()
