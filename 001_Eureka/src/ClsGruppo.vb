@@ -16,7 +16,7 @@ Public Class ClsGruppo
         ReDim Bcalc(nrCalc)
     End Sub
     Public Function Clone() As ClsGruppo
-        Dim r As New ClsGruppo(Bcalc.Length - 1) With {.Descr = Me.Descr, .BIso = Me.BIso}
+        Dim r As New ClsGruppo(Bcalc.Length - 1) With {.Descr = Me.Descr, .BIso = Me.BIso, .bRel = Me.bRel}
         For i = 0 To Bcalc.Length - 1
             r.Bcalc(i) = Me.Bcalc(i)
         Next
@@ -186,6 +186,7 @@ Public Class ClsGruppo
         ' This check runs whatever the Bdetr setting. In the report, the bonus row appears only
         ' when Bdetr is set.
         r.Cells(4).Tag = Convert.ToByte(Uconfr <= Udetr)
+        r.Cells(8).Value = Me.bRel
         grd.CurrentCell = r.Cells(0)
     End Sub
 

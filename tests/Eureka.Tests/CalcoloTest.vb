@@ -46,7 +46,7 @@ Public Class CalcoloTest
         Dim gr As New ClsGruppo(1) With {.Descr = "Pareti"}
         gr.Bcalc(0) = True
         gr.Bcalc(1) = True
-        Dim g = Progetto.Griglia(5)
+        Dim g = Progetto.Griglia(9)
         gr.ScriviRiga(g, 0)
         Assert.True(gr.BOrient)
         Assert.Equal((15.4 + 6) / 56, CDbl(g.Rows(0).Cells(1).Value), 6)

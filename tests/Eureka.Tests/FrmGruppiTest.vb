@@ -70,4 +70,33 @@ Public Class FrmGruppiTest
         End Try
     End Sub
 
+    ' La spunta della relazione resta dopo Modifica e al ritorno sulla schermata, come nella relazione.
+    <Fact>
+    Public Sub LaSpuntaRestaDopoModificaERitorno()
+        Dim p = Progetto.Nuovo(ClsProg.TipoIntervento.Ristrutturazione2, 2)
+        p.Strutture.Add(Progetto.Parete("Parete nord"))
+        p.Strutture.Add(Progetto.Parete("Parete sud"))
+        For i = 0 To 1
+            Dim gr As New ClsGruppo(1) With {.Descr = {"Gruppo A", "Gruppo B"}(i)}
+            gr.Bcalc(i) = True
+            p.Gruppi.Add(gr)
+        Next
+        Dim main = Principale()
+        Try
+            Dim frm = Apri(main, Nodi(main)("ndGruppi"))
+            Dim grd = Trova(Of DataGridView)(frm, "GrdGruppi")
+            grd.Rows(0).Cells(8).Value = True
+            ConDialogo(Sub() Clic(grd, 5, 0), Conferma(Nothing))
+            Apri(main, Nodi(main)("ndStrutture"))
+            frm = Apri(main, Nodi(main)("ndGruppi"))
+            grd = Trova(Of DataGridView)(frm, "GrdGruppi")
+            Assert.Equal({True, False}, grd.Rows.Cast(Of DataGridViewRow).Select(Function(r) CBool(r.Cells(8).Value)))
+            Dim rtf = FrmMyRtfRep.TestoRtf(p.CreaDoc)
+            Assert.Contains("Gruppo A", rtf)
+            Assert.DoesNotContain("Gruppo B", rtf)
+        Finally
+            Chiudi(main)
+        End Try
+    End Sub
+
 End Class
