@@ -19,7 +19,9 @@ Public Class ClsCalcolo
             ' keeps the copy's Btr equal to the source even when it differs from the table value.
             .TipoAmbNrisc = TipoAmbNrisc
             .Btr = Btr
-            .BIso = BIso
+            ' The field, not the property: the copy is not yet in Prog.Strutture, so the setter
+            ' would look up its groups with index -1.
+            .mbIso = mbIso
             .BptSerr = BptSerr
             For Each elem As ClsElemento In Elementi
                 .Elementi.Add(elem.Clone)
@@ -371,7 +373,7 @@ Public Class ClsCalcolo
                             ' Ht of the structure, so the largest fills the 2.75cm of the cell.
                             ' For example, Ht 40 with Lmax 80 gives 1.375cm. Lmax is at least this
                             ' Ht, so it is above 0 whenever the bar is drawn.
-                            .Width = String.Format("{0}cm", elop.Ht / Lmax * 2.75)
+                            .Width = MigraDoc.DocumentObjectModel.Unit.FromCentimeter(elop.Ht / Lmax * 2.75)
                             .Height = "0.34cm"
                             ' A 0.34cm bar with a 0.025cm offset sits inside the 0.4cm row height.
                             .Top = "0.025cm"
@@ -442,7 +444,7 @@ Public Class ClsCalcolo
                     cel = .Cells(4)
                     If elotr.Ht > 0 Then
                         With cel.Elements.AddTextFrame()
-                            .Width = String.Format("{0}cm", elotr.Ht / Lmax * 2.75)
+                            .Width = MigraDoc.DocumentObjectModel.Unit.FromCentimeter(elotr.Ht / Lmax * 2.75)
                             .Height = "0.34cm"
                             .Top = "0.025cm"
                             .WrapFormat.Style = MigraDoc.DocumentObjectModel.Shapes.WrapStyle.Through
@@ -512,7 +514,7 @@ Public Class ClsCalcolo
                     cel = .Cells(4)
                     If elopo.Ht > 0 Then
                         With cel.Elements.AddTextFrame()
-                            .Width = String.Format("{0}cm", elopo.Ht / Lmax * 2.75)
+                            .Width = MigraDoc.DocumentObjectModel.Unit.FromCentimeter(elopo.Ht / Lmax * 2.75)
                             .Height = "0.34cm"
                             .Top = "0.025cm"
                             .WrapFormat.Style = MigraDoc.DocumentObjectModel.Shapes.WrapStyle.Through
@@ -606,22 +608,26 @@ Public Class ClsCalcolo
         Dim cmd As New OleDb.OleDbCommand(sel, cnn)
         Dim DR As OleDb.OleDbDataReader
         DR = cmd.ExecuteReader
-        ' Only the first matching row is used.
-        DR.Read()
-        Apri(DR)
-        DR.Close()
-        sel = $"SELECT * FROM calcElem WHERE IDcalc={ID} ORDER BY IDelem"
-        cmd.CommandText = sel
-        DR = cmd.ExecuteReader
-        Do While DR.Read
-            ' The tipo column selects the concrete element type to create before the element reads
-            ' its own fields.
-            Dim el As ClsElemento = factory(CInt(DR!tipo)).Invoke()
-            el.Apri(DR)
-            ' Loaded elements are appended, so elements already in Elementi are kept.
-            Elementi.Add(el)
-        Loop
-        DR.Close()
+        Try
+            ' Only the first matching row is used.
+            DR.Read()
+            Apri(DR)
+            DR.Close()
+            sel = $"SELECT * FROM calcElem WHERE IDcalc={ID} ORDER BY IDelem"
+            cmd.CommandText = sel
+            DR = cmd.ExecuteReader
+            Do While DR.Read
+                ' The tipo column selects the concrete element type to create before the element
+                ' reads its own fields.
+                Dim el As ClsElemento = factory(CInt(DR!tipo)).Invoke()
+                el.Apri(DR)
+                ' Loaded elements are appended, so elements already in Elementi are kept.
+                Elementi.Add(el)
+            Loop
+        Finally
+            ' A missing row or an element that fails to load still closes the reader.
+            DR.Close()
+        End Try
     End Sub
 
     Sub Apri(ByVal cnn As SQLite.SQLiteConnection, ByVal ID As Integer)
@@ -631,21 +637,25 @@ Public Class ClsCalcolo
         Dim cmd As New SQLite.SQLiteCommand(sel, cnn)
         Dim DR As SQLite.SQLiteDataReader
         DR = cmd.ExecuteReader
-        DR.Read()
-        Apri(DR)
-        DR.Close()
-        sel = $"SELECT * FROM calcElem WHERE IDcalc={ID} ORDER BY IDelem"
-        cmd.CommandText = sel
-        DR = cmd.ExecuteReader
-        Do While DR.Read
-            ' The tipo column selects the concrete element type to create before the element reads
-            ' its own fields.
-            Dim el As ClsElemento = factory(CInt(DR!tipo)).Invoke()
-            el.Apri(DR)
-            ' Loaded elements are appended, so elements already in Elementi are kept.
-            Elementi.Add(el)
-        Loop
-        DR.Close()
+        Try
+            DR.Read()
+            Apri(DR)
+            DR.Close()
+            sel = $"SELECT * FROM calcElem WHERE IDcalc={ID} ORDER BY IDelem"
+            cmd.CommandText = sel
+            DR = cmd.ExecuteReader
+            Do While DR.Read
+                ' The tipo column selects the concrete element type to create before the element
+                ' reads its own fields.
+                Dim el As ClsElemento = factory(CInt(DR!tipo)).Invoke()
+                el.Apri(DR)
+                ' Loaded elements are appended, so elements already in Elementi are kept.
+                Elementi.Add(el)
+            Loop
+        Finally
+            ' A missing row or an element that fails to load still closes the reader.
+            DR.Close()
+        End Try
     End Sub
 
 

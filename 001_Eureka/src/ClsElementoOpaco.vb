@@ -134,14 +134,14 @@ Public Class ClsElementoOpaco
         For Each dr As DataRow In dt.Rows
             Dim O = Convert.ToInt32(dr("orient"))
             Dim od As String
-            ' Catalogue codes are -2 internal, -1 floor and 1 wall. Every other code, anomalies
-            ' included, is shown as roof.
+            ' Catalogue codes are -2 internal, -1 floor, 1 and above 2 wall, as Importa translates
+            ' them. Every other code, anomalies included, is shown as roof.
             Select Case O
                 Case -2
                     od = "Solaio interno"
                 Case -1
                     od = "Solaio pavimento"
-                Case 1
+                Case 1, Is > 2
                     od = "Parete verticale"
                 Case Else 'acquisice anche eventuali anomalie
                     od = "Solaio copertura"
@@ -209,8 +209,8 @@ Public Class ClsElementoOpaco
 
 
                 ' Translates catalogue codes into indices of mOrientDescr: -2 becomes 3, -1
-                ' becomes 2, and anything above 2 becomes 1. The codes 0, 1 and 2 are kept as they
-                ' are.
+                ' becomes 2, and anything above 2 becomes 1. The codes 0 and 1 are kept as they
+                ' are; any other code is a roof, as LoadDgv shows it.
                 Select Case O.Orient
                     Case Is = -2
                         O.Orient = 3 'INTERNI
@@ -218,7 +218,9 @@ Public Class ClsElementoOpaco
                         O.Orient = 2 'PAVIMENTI
                     Case Is > 2
                         O.Orient = 1 'PARETI-VETRI-PORTE
+                    Case 0, 1
                     Case Else
+                        O.Orient = 0
                 End Select
 
                 P.Add(O)

@@ -344,24 +344,30 @@ Public Class ClsGruppo
     Public Sub Apri(cnn As OleDb.OleDbConnection, ID As Integer)
         Dim cmd As New OleDb.OleDbCommand(String.Format("SELECT * FROM gruppi WHERE IDgr={0}", ID), cnn)
         Dim r As OleDb.OleDbDataReader = cmd.ExecuteReader
-        If r.HasRows Then
-            r.Read()
-            Me.Descr = r("descr").ToString
-            ' The stored nrCalc is a count, so the upper bound is nrCalc - 1. This matches Salva,
-            ' which writes Bcalc.Length.
-            ReDim Me.Bcalc(CInt(r("nrCalc")) - 1)
-            r.Close()
+        Try
+            If r.HasRows Then
+                r.Read()
+                Me.Descr = r("descr").ToString
+                ' The stored nrCalc is a count, so the upper bound is nrCalc - 1. This matches
+                ' Salva, which writes Bcalc.Length.
+                ReDim Me.Bcalc(CInt(r("nrCalc")) - 1)
+                r.Close()
 
-            cmd.CommandText = String.Format("SELECT * FROM grCalc WHERE IDgr={0}", ID)
-            r = cmd.ExecuteReader
-            Do While r.Read
-                Me.Bcalc(CInt(r("IDcalc"))) = True
-            Loop
+                cmd.CommandText = String.Format("SELECT * FROM grCalc WHERE IDgr={0}", ID)
+                r = cmd.ExecuteReader
+                Do While r.Read
+                    Me.Bcalc(CInt(r("IDcalc"))) = True
+                Loop
+                r.Close()
+                ' BIso is true only if every selected structure is BIso. All returns True on an
+                ' empty selection, so a group with no structures gets BIso = True.
+                Me.BIso = Me.Bcalc.Select(Function(value, index) New With {.Bcalc = value, .Struttura = Prog.Strutture(index)}).Where(Function(x) x.Bcalc).All(Function(x) x.Struttura.BIso)
+            End If
+        Finally
+            ' Closed also when no row matches or a read fails, so the connection stays free.
             r.Close()
-            ' BIso is true only if every selected structure is BIso. All returns True on an empty
-            ' selection, so a group with no structures gets BIso = True.
-            Me.BIso = Me.Bcalc.Select(Function(value, index) New With {.Bcalc = value, .Struttura = Prog.Strutture(index)}).Where(Function(x) x.Bcalc).All(Function(x) x.Struttura.BIso)
-        End If
+            cmd.Dispose()
+        End Try
     End Sub
     ''' <summary>
     ''' Same logic as the OleDb overload, so keep the two in step.
@@ -369,20 +375,26 @@ Public Class ClsGruppo
     Public Sub Apri(cnn As SQLite.SQLiteConnection, ID As Integer)
         Dim cmd As New SQLite.SQLiteCommand(String.Format("SELECT * FROM gruppi WHERE IDgr={0}", ID), cnn)
         Dim r As SQLite.SQLiteDataReader = cmd.ExecuteReader
-        If r.HasRows Then
-            r.Read()
-            Me.Descr = r("descr").ToString
-            ReDim Me.Bcalc(CInt(r("nrCalc")) - 1)
-            r.Close()
+        Try
+            If r.HasRows Then
+                r.Read()
+                Me.Descr = r("descr").ToString
+                ReDim Me.Bcalc(CInt(r("nrCalc")) - 1)
+                r.Close()
 
-            cmd.CommandText = String.Format("SELECT * FROM grCalc WHERE IDgr={0}", ID)
-            r = cmd.ExecuteReader
-            Do While r.Read
-                Me.Bcalc(CInt(r("IDcalc"))) = True
-            Loop
+                cmd.CommandText = String.Format("SELECT * FROM grCalc WHERE IDgr={0}", ID)
+                r = cmd.ExecuteReader
+                Do While r.Read
+                    Me.Bcalc(CInt(r("IDcalc"))) = True
+                Loop
+                r.Close()
+                Me.BIso = Me.Bcalc.Select(Function(value, index) New With {.Bcalc = value, .Struttura = Prog.Strutture(index)}).Where(Function(x) x.Bcalc).All(Function(x) x.Struttura.BIso)
+            End If
+        Finally
+            ' Closed also when no row matches or a read fails, so the connection stays free.
             r.Close()
-            Me.BIso = Me.Bcalc.Select(Function(value, index) New With {.Bcalc = value, .Struttura = Prog.Strutture(index)}).Where(Function(x) x.Bcalc).All(Function(x) x.Struttura.BIso)
-        End If
+            cmd.Dispose()
+        End Try
     End Sub
     ''' <summary>
     ''' Only inserts. Existing rows for this IDgr are not updated or removed here. Only selected

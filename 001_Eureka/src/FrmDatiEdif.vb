@@ -64,8 +64,9 @@ Public Class FrmDatiEdif
     End Sub
 
     Private Sub ChkDetr_VisibleChanged(sender As Object, e As EventArgs) Handles ChkDetr.VisibleChanged
-        ' A hidden box is also unchecked, so Bdetr goes false and the bonus row hides.
-        If Not ChkDetr.Visible Then
+        ' A box hidden by the type of intervention is also unchecked, so Bdetr goes false and the
+        ' bonus row hides. Hiding or closing the form hides the box too, and keeps the tick.
+        If Not ChkDetr.Visible AndAlso Not Prog.BdetrLim Then
             ChkDetr.Checked = False
         End If
 

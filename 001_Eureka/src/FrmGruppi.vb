@@ -164,6 +164,7 @@ Public Class FrmGruppi
             Using brForeGround As New SolidBrush(clrFore)
                 e.Graphics.DrawString(s, e.CellStyle.Font, brForeGround, rt, strFormat)
             End Using
+            strFormat.Dispose()
 
             'SIMBOLI (figure per raggruppamenti usc usm)
             Dim cell As DataGridViewCell = GrdGruppi.Rows(e.RowIndex).Cells(e.ColumnIndex)
@@ -185,6 +186,7 @@ Public Class FrmGruppi
                 Using brClrSimb As New SolidBrush(clr)
                     e.Graphics.DrawString(testo, fnt, brClrSimb, rtSimb, strFormatSimb)
                 End Using
+                strFormatSimb.Dispose()
             End If
             ' Without this, the default painting would draw the value again on top.
             e.Handled = True

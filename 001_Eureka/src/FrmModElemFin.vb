@@ -27,15 +27,22 @@ Public Class FrmModElemFin
     End Sub
 
     ''' <summary>
-    ''' Setting each text fires its TextChanged handler, which writes the rounded text back into
-    ''' elem, e.g. Uw 1.23456 shown as "1.235".
+    ''' True while CaricaElemento writes the texts.
+    ''' </summary>
+    Private bCarica As Boolean
+
+    ''' <summary>
+    ''' The texts are rounded, e.g. Uw 1.23456 shown as "1.235"; bCarica keeps the TextChanged
+    ''' handlers from writing them back into elem.
     ''' </summary>
     Private Sub CaricaElemento()
 
+        bCarica = True
         TxtDescr.Text = elem.Descr
         TxtU.Text = elem.Uw.ToString("0.000")
         TxtArea.Text = elem.Aw.ToString("0.00")
         TxtNr.Text = elem.Nr.ToString
+        bCarica = False
 
     End Sub
 
@@ -75,18 +82,18 @@ Public Class FrmModElemFin
     End Sub
 
     Private Sub TxtU_TextChanged(sender As Object, e As EventArgs) Handles TxtU.TextChanged
-        elem.Uw = ZenvozoUtil.Val(TxtU.Text)
+        If Not bCarica Then elem.Uw = ZenvozoUtil.Val(TxtU.Text)
 
     End Sub
 
     Private Sub TxtArea_TextChanged(sender As Object, e As EventArgs) Handles TxtArea.TextChanged
-        elem.Aw = ZenvozoUtil.Val(TxtArea.Text)
+        If Not bCarica Then elem.Aw = ZenvozoUtil.Val(TxtArea.Text)
 
     End Sub
 
     Private Sub TxtNr_TextChanged(sender As Object, e As EventArgs) Handles TxtNr.TextChanged
-        ' Empty text gives 0; a number above 255 makes CByte throw.
-        elem.Nr = If(TxtNr.Text = "", 0, CByte(TxtNr.Text))
+        ' Empty text gives 0; a number above 255 gives 255, the most that Nr holds.
+        elem.Nr = If(TxtNr.Text = "", 0, CByte(Math.Min(ZenvozoUtil.Val(TxtNr.Text), Byte.MaxValue)))
 
     End Sub
 

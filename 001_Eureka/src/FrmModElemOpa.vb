@@ -42,13 +42,20 @@ Public Class FrmModElemOpa
 
 
     ''' <summary>
-    ''' Setting the text boxes fires their TextChanged handlers, which write the values back into
+    ''' True while CaricaElemento writes the texts.
+    ''' </summary>
+    Private bCarica As Boolean
+
+    ''' <summary>
+    ''' The texts are rounded; bCarica keeps the TextChanged handlers from writing them back into
     ''' elem.
     ''' </summary>
     Private Sub CaricaElemento()
+        bCarica = True
         TxtDescr.Text = elem.Descr
         TxtU.Text = elem.U.ToString("0.000")
         TxtArea.Text = elem.A.ToString("0.00")
+        bCarica = False
     End Sub
 
     Private Sub Txt_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtU.KeyPress,
@@ -64,11 +71,11 @@ Public Class FrmModElemOpa
     End Sub
 
     Private Sub TxtU_TextChanged(sender As Object, e As EventArgs) Handles TxtU.TextChanged
-        elem.U = ZenvozoUtil.Val(TxtU.Text)
+        If Not bCarica Then elem.U = ZenvozoUtil.Val(TxtU.Text)
     End Sub
 
     Private Sub TxtArea_TextChanged(sender As Object, e As EventArgs) Handles TxtArea.TextChanged
-        elem.A = ZenvozoUtil.Val(TxtArea.Text)
+        If Not bCarica Then elem.A = ZenvozoUtil.Val(TxtArea.Text)
     End Sub
 
     Private Sub BtnOK_Click(sender As Object, e As EventArgs) Handles BtnOK.Click

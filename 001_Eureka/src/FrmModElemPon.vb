@@ -25,12 +25,20 @@ Public Class FrmModElemPon
         CaricaElemento()
     End Sub
 
+    ''' <summary>
+    ''' True while CaricaElemento writes the texts, so the rounded Psi and length are not written
+    ''' back into elem.
+    ''' </summary>
+    Private bCarica As Boolean
+
     Private Sub CaricaElemento()
+        bCarica = True
         TxtDescr.Text = elem.Descr
         TxtPsi.Text = If(Prog.BmisInt, elem.PsiI.ToString("0.000"), elem.PsiE.ToString("0.000"))
         TxtLungh.Text = elem.Lungh.ToString("0.00")
         ' Perc is stored as a fraction, so 0.25 shows as 25.
         TxtPerc.Text = (elem.Perc * 100).ToString()
+        bCarica = False
     End Sub
 
     Private Sub CaricaGrd()
@@ -60,6 +68,7 @@ Public Class FrmModElemPon
     End Sub
 
     Private Sub TxtPsi_TextChanged(sender As Object, e As EventArgs) Handles TxtPsi.TextChanged
+        If bCarica Then Exit Sub
         If Prog.BmisInt Then
             elem.PsiI = ZenvozoUtil.Val(TxtPsi.Text)
         Else
@@ -68,7 +77,7 @@ Public Class FrmModElemPon
     End Sub
 
     Private Sub TxtLungh_TextChanged(sender As Object, e As EventArgs) Handles TxtLungh.TextChanged
-        elem.Lungh = ZenvozoUtil.Val(TxtLungh.Text)
+        If Not bCarica Then elem.Lungh = ZenvozoUtil.Val(TxtLungh.Text)
     End Sub
 
     Private Sub TxtPerc_TextChanged(sender As Object, e As EventArgs) Handles TxtPerc.TextChanged

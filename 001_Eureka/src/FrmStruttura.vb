@@ -287,6 +287,7 @@ Public Class FrmStruttura
                     e.Graphics.DrawString(esito.Item1, esito.Item3, brushFore, rct2, sf)
                 End Using
             End If
+            sf.Dispose()
             e.Handled = True
         End If
     End Sub

@@ -161,6 +161,7 @@ Public Class FrmStrutture
             Using brushFore As New SolidBrush(Brushcolore)
                 e.Graphics.DrawString(strVal, e.CellStyle.Font, brushFore, rct, sf)
             End Using
+            sf.Dispose()
 
             Dim cella As DataGridViewCell = GrdCalc.Rows(e.RowIndex).Cells(e.ColumnIndex)
             ' A cell with no Tag gets no mark.
@@ -178,6 +179,7 @@ Public Class FrmStrutture
                 Using brushFore As New SolidBrush(colore)
                     e.Graphics.DrawString(lettera, stile, brushFore, rct2, sf2)
                 End Using
+                sf2.Dispose()
             End If
 
             ' Marks the cell as handled so the default painting does not draw over it.

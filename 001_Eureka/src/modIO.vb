@@ -98,8 +98,10 @@ Module modIO
             End If
 
         Catch ex As Exception
-            ' If opening fails, Prog stays the new empty project.
+            ' If opening fails, Prog stays the new empty project, and the file is forgotten so that
+            ' the next save asks for a name instead of overwriting it.
             MessageBox.Show(ex.Message)
+            sFile = ""
         End Try
         ' The extension changes so the next save does not overwrite the opened file.
         If Prog.bLeto Then sFile = sFile.Replace(".leto", ".eureka")

@@ -76,4 +76,34 @@ Public Class FrmStrutturaTest
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SerramentiOltre255DalDialogo()
+        Dim c = Parete()
+        Using frm As New FrmStruttura(0)
+            Dim principale As Form = frm.MdiParent
+            Try
+                principale.Show()
+                frm.Show()
+                Using t As New Timer With {.Interval = 100}
+                    AddHandler t.Tick, Sub()
+                                           Dim dlg = Application.OpenForms.OfType(Of FrmModElemFin).FirstOrDefault(Function(f) f.Modal)
+                                           If dlg Is Nothing Then Return
+                                           t.Stop()
+                                           Trova(Of TextBox)(dlg, "TxtU").Text = "1.4"
+                                           Trova(Of TextBox)(dlg, "TxtArea").Text = "2"
+                                           Trova(Of TextBox)(dlg, "TxtNr").Text = "300"
+                                           Trova(Of Button)(dlg, "BtnOK").PerformClick()
+                                       End Sub
+                    t.Start()
+                    Trova(Of Button)(frm, "BtnAggFin").PerformClick()
+                End Using
+                ' il numero si ferma a 255, il massimo di Nr
+                Dim el = Assert.IsType(Of ClsElementoTrasparente)(Assert.Single(c.Elementi))
+                Assert.Equal(CByte(255), el.Nr)
+            Finally
+                Chiudi(principale)
+            End Try
+        End Using
+    End Sub
+
 End Class

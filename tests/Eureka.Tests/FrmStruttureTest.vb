@@ -8,6 +8,7 @@ Public Class FrmStruttureTest
     Public Sub AggiungiDuplicaSpostaEdElimina()
         Dim p = Progetto.Nuovo(ClsProg.TipoIntervento.Ristrutturazione2, 2)
         p.Strutture.Add(Progetto.Parete("Parete nord"))
+        p.Strutture(0).BIso = True
         p.Strutture.Add(New ClsCalcolo With {.Descr = "Solaio"})
         Dim gr As New ClsGruppo(1) With {.Descr = "Pareti"}
         gr.Bcalc(0) = True
@@ -18,9 +19,11 @@ Public Class FrmStruttureTest
             Dim grd = Trova(Of DataGridView)(frm, "GrdCalc")
             Assert.Equal(2, grd.Rows.Count)
             Trova(Of Button)(frm, "btnAgg").PerformClick()
-            ' la copia della parete (pulsante Duplica) va in fondo, fuori dai raggruppamenti
+            ' la copia della parete (pulsante Duplica), con l'aumento del 30% di Ulim, va in fondo,
+            ' fuori dai raggruppamenti
             Clic(grd, 6, 0)
             Assert.Equal({"Parete nord", "Solaio", "Nuova struttura", "Parete nord (1)"}, p.Strutture.Select(Function(c) c.Descr))
+            Assert.True(p.Strutture(3).BIso)
             Assert.Equal({True, False, False, False}, gr.Bcalc)
             ' la parete scende di un posto con il suo raggruppamento, poi si elimina
             grd.CurrentCell = grd.Rows(0).Cells(0)

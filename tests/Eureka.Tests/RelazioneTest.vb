@@ -8,6 +8,8 @@ Public Class RelazioneTest
         Dim p = Progetto.Nuovo(ClsProg.TipoIntervento.Ristrutturazione2, 2)
         p.Strutture.Add(Progetto.Parete("Parete nord"))
         p.Strutture.Add(Progetto.Parete("Parete sud"))
+        ' una barra di H molto corta (meno di 0,00001 cm)
+        p.Strutture(0).Elementi.Add(New ClsElementoOpaco With {.Descr = "Griglia", .U = 0.3, .A = 0.0001})
         For i = 0 To 1
             Dim gr As New ClsGruppo(1) With {.Descr = $"Gruppo {i}", .bRel = (i = 0)}
             gr.Bcalc(i) = True
@@ -17,6 +19,7 @@ Public Class RelazioneTest
         Assert.Contains("Ristrutturazione importante di 2", rtf)
         Assert.Contains("Gruppo 0", rtf)
         Assert.Contains("Struttura: Parete nord", rtf)
+        Assert.Contains("Griglia", rtf)
         Assert.DoesNotContain("Gruppo 1", rtf)
         Assert.DoesNotContain("Parete sud", rtf)
         Assert.Contains("\pict", rtf)

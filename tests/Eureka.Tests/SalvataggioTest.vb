@@ -73,4 +73,24 @@ Public Class SalvataggioTest
         Assert.Equal({False, True}, r.Gruppi(0).Bcalc)
     End Sub
 
+    <Fact>
+    Public Sub ApriNonRiuscitoNonSovrascriveIlFile()
+        Progetto.Nuovo(ClsProg.TipoIntervento.Coibent, 1)
+        Dim nomeFile = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString & ".eureka")
+        File.WriteAllText(nomeFile, "non e' un progetto")
+        modIO.GetField("sFile").SetValue(Nothing, nomeFile)
+        Dim main = Principale()
+        Try
+            ' il messaggio d'errore, poi Salva chiede il nome (il dialogo si chiude senza nome)
+            Esegui("ApriProgEureka")
+            Assert.Equal(1, ChiudiMessaggi.Chiusi)
+            Esegui("SalvaProgEureka")
+            Assert.Equal(1, ChiudiMessaggi.Chiusi)
+            Assert.Equal("non e' un progetto", File.ReadAllText(nomeFile))
+        Finally
+            Chiudi(main)
+            File.Delete(nomeFile)
+        End Try
+    End Sub
+
 End Class
