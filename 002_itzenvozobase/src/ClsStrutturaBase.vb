@@ -161,6 +161,7 @@ Public Class ClsStrutturaBase(Of TParete As {ClsInvolucro, ClsInvolucro.IOpa},
         ' The image goes into the first row's fourth cell, which is merged down over the three
         ' rows below, so the pie spans the whole table height.
         ZenvozoRtfRep.AddImageToParagraph(ZenvozoRtfRep.ChartToImage(chrt), tbHT.Rows(0).Cells(4 - 1).AddParagraph, 2.5, ParagraphAlignment.Center)
+        chrt.Dispose()
 
 
         ' The empty paragraph separates the table from whatever follows in the section.

@@ -462,6 +462,8 @@ Partial Public Class ClsTerra
                 'probabilmente non sono fuscito ad aprire il database
             End Try
         End If
+        ' The last reader is closed also when no row matched or the older layout failed to read.
+        dr.Close()
 
 
         ' Keeps at least one wall, since Muri(0) is indexed elsewhere in this class.
@@ -470,6 +472,7 @@ Partial Public Class ClsTerra
         End If
 
         Me.CalcLs()
+        cmd.Dispose()
 
 
     End Sub
@@ -480,7 +483,8 @@ Partial Public Class ClsTerra
         Try
             dr = cmd.ExecuteReader
             ' Only the first row is used. With no row, the object is unchanged. Any failure is
-            ' ignored, so a partial load can remain, and Ls is not recomputed here.
+            ' ignored, so a partial load can remain, and Ls is not recomputed here. The reader is
+            ' closed in Finally on every path.
             If Not dr.HasRows Then Return
             dr.Read()
             mTerra.ID = CInt(dr("IDterr"))
@@ -506,6 +510,9 @@ Partial Public Class ClsTerra
             dr.Close()
         Catch ex2 As Exception
 
+        Finally
+            dr?.Close()
+            cmd.Dispose()
         End Try
     End Sub
 
@@ -649,6 +656,7 @@ Partial Public Class ClsTerra
             End Try
 
         End If
+        dr.Close()
 
         If Not Muri.Any Then
             Muri.Add(New ClsElemTerra)
@@ -660,7 +668,7 @@ Partial Public Class ClsTerra
     End Sub
     ''' <summary>
     ''' This only inserts. Saving the same ID and IDterr twice leaves two terra rows. A failed
-    ''' insert is ignored, so the updates below may match no row.
+    ''' insert is raised to the caller, so the updates and the elements are not saved without it.
     ''' </summary>
     Public Sub Salva(cnn As OleDb.OleDbConnection, ID As Integer, Optional IDterr As Integer = 0)
         Dim cmd As New OleDb.OleDbCommand("", cnn)
@@ -676,7 +684,7 @@ Partial Public Class ClsTerra
             cmd.Parameters.AddWithValue("@lambda", mTerra.Lambda)
             cmd.ExecuteNonQuery()
         Catch ex As Exception
-
+            Throw
         End Try
         cmd.Parameters.Clear()
 

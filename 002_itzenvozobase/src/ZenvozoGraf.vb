@@ -39,7 +39,11 @@ Public Module ZenvozoGraf
         End If
         Ds.DrawString(H.ToString("0.00"), fnt, brsBla, 2, 4)
         Ds.Dispose()
+        brsCol.Dispose()
+        brsBla.Dispose()
+        fnt.Dispose()
         GrafH = Bm.Clone
+        Bm.Dispose()
     End Function
 
 End Module
