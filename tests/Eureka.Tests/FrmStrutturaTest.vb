@@ -15,6 +15,21 @@ Public Class FrmStrutturaTest
         Return c
     End Function
 
+    ' Preme il pulsante della scheda; nel dialogo modale che si apre compila i campi e preme OK.
+    Private Shared Sub Dialogo(Of T As Form)(frm As Form, pulsante As String, compila As Action(Of T))
+        Using tm As New Timer With {.Interval = 100}
+            AddHandler tm.Tick, Sub()
+                                    Dim dlg = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Modal)
+                                    If dlg Is Nothing Then Return
+                                    tm.Stop()
+                                    compila(dlg)
+                                    Trova(Of Button)(dlg, "BtnOK").PerformClick()
+                                End Sub
+            tm.Start()
+            Trova(Of Button)(frm, pulsante).PerformClick()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub AggiungiOpacoDalDialogoAggiornaIRisultati()
         Dim c = Parete()
@@ -25,18 +40,10 @@ Public Class FrmStrutturaTest
             Try
                 principale.Show()
                 frm.Show()
-                Using t As New Timer With {.Interval = 100}
-                    AddHandler t.Tick, Sub()
-                                           Dim dlg = Application.OpenForms.OfType(Of FrmModElemOpa).FirstOrDefault(Function(f) f.Modal)
-                                           If dlg Is Nothing Then Return
-                                           t.Stop()
-                                           Trova(Of TextBox)(dlg, "TxtU").Text = "0.30"
-                                           Trova(Of TextBox)(dlg, "TxtArea").Text = "20"
-                                           Trova(Of Button)(dlg, "BtnOK").PerformClick()
-                                       End Sub
-                    t.Start()
-                    Trova(Of Button)(frm, "BtnAggOpa").PerformClick()
-                End Using
+                Dialogo(Of FrmModElemOpa)(frm, "BtnAggOpa", Sub(dlg)
+                                                                Trova(Of TextBox)(dlg, "TxtU").Text = "0.30"
+                                                                Trova(Of TextBox)(dlg, "TxtArea").Text = "20"
+                                                            End Sub)
 
                 Dim el = Assert.IsType(Of ClsElementoOpaco)(Assert.Single(c.Elementi))
                 Assert.Equal(0.3, el.U)
@@ -84,19 +91,11 @@ Public Class FrmStrutturaTest
             Try
                 principale.Show()
                 frm.Show()
-                Using t As New Timer With {.Interval = 100}
-                    AddHandler t.Tick, Sub()
-                                           Dim dlg = Application.OpenForms.OfType(Of FrmModElemFin).FirstOrDefault(Function(f) f.Modal)
-                                           If dlg Is Nothing Then Return
-                                           t.Stop()
-                                           Trova(Of TextBox)(dlg, "TxtU").Text = "1.4"
-                                           Trova(Of TextBox)(dlg, "TxtArea").Text = "2"
-                                           Trova(Of TextBox)(dlg, "TxtNr").Text = "300"
-                                           Trova(Of Button)(dlg, "BtnOK").PerformClick()
-                                       End Sub
-                    t.Start()
-                    Trova(Of Button)(frm, "BtnAggFin").PerformClick()
-                End Using
+                Dialogo(Of FrmModElemFin)(frm, "BtnAggFin", Sub(dlg)
+                                                                Trova(Of TextBox)(dlg, "TxtU").Text = "1.4"
+                                                                Trova(Of TextBox)(dlg, "TxtArea").Text = "2"
+                                                                Trova(Of TextBox)(dlg, "TxtNr").Text = "300"
+                                                            End Sub)
                 ' il numero si ferma a 255, il massimo di Nr
                 Dim el = Assert.IsType(Of ClsElementoTrasparente)(Assert.Single(c.Elementi))
                 Assert.Equal(CByte(255), el.Nr)
