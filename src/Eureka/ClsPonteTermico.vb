@@ -141,14 +141,14 @@ Public Class ClsPonteTermico
 #End Region
 #Region "carica, salva, apri, importa"
     Public Overrides Sub LoadDgv(cmd As IDbCommand, ByRef grdImp As DataGridView)
-        Dim ID As String = ""
+        Dim colIDpon As String = ""
         ' elenco delle categorie di ponte
         cmd.CommandText = $"SELECT * FROM ponti WHERE 1=0"
         Using rdr As IDataReader = cmd.ExecuteReader(CommandBehavior.SchemaOnly)
-            ID = rdr.GetSchemaTable.Rows(0)("ColumnName").ToString
+            colIDpon = rdr.GetSchemaTable.Rows(0)("ColumnName").ToString
         End Using
         Dim ponti As New DataTable
-        cmd.CommandText = $"SELECT * FROM ponti ORDER BY {ID}"
+        cmd.CommandText = $"SELECT * FROM ponti ORDER BY {colIDpon}"
         ponti.Load(cmd.ExecuteReader)
         ' modifica della griglia
         ponti.Columns.Add(New DataColumn("chk", GetType(Boolean)) With {.DefaultValue = False})

@@ -45,7 +45,7 @@ Public Class FrmClimaExt
     Private bSyncing As Boolean = False
 
 
-    Private Sub FrmClima_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
+    Private Sub FrmClimaExt_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
         bLoading = False
         bSyncing = True
         'visualizzo i risultati
@@ -88,8 +88,8 @@ Public Class FrmClimaExt
             da.SelectCommand.Parameters.AddWithValue("@sigla", Prog.Clima.Sigla)
             da.Fill(dt)
         End Using
-        ' Detached so binding does not run ScriviCoord for the first row. The selection at 903
-        ' runs with the handler attached. A name that is not found gives -1, and the handler
+        ' Detached so binding does not run ScriviCoord for the first row. The selection by name
+        ' below runs with the handler attached. A name that is not found gives -1, and the handler
         ' returns early.
         RemoveHandler cboComune.SelectedIndexChanged, AddressOf CboComune_SelectedIndexChanged
         cboComune.DisplayMember = "comune"
@@ -192,7 +192,7 @@ Public Class FrmClimaExt
             Exit Sub
         End If
         Prog.Clima.LatGr = Val(txtLatGr.Text)
-        ' A new degree value clears minutes and seconds. Empty text at 979 sets degrees to 0 and
+        ' A new degree value clears minutes and seconds. Empty text, above, sets degrees to 0 and
         ' leaves them as they are.
         If CInt(Prog.Clima.Lat) <> Prog.Clima.LatGr Then
             Prog.Clima.LatMin = 0

@@ -24,7 +24,7 @@ Public Class FrmGruppi
             GrdGruppi.CurrentCell = Nothing
         End If
     End Sub
-    Private Sub BtnGruppi_Click(sender As Object, e As EventArgs) Handles BtnAgg.Click
+    Private Sub BtnAgg_Click(sender As Object, e As EventArgs) Handles BtnAgg.Click
         FrmGruppo.gruppo = New ClsGruppo(Prog.Strutture.Count - 1) With {
             .Descr = "Nuovo raggruppamento"}
         If FrmGruppo.ShowDialog <> DialogResult.Cancel Then
@@ -170,10 +170,10 @@ Public Class FrmGruppi
             Dim cell As DataGridViewCell = GrdGruppi.Rows(e.RowIndex).Cells(e.ColumnIndex)
             If cell.Tag IsNot Nothing Then
                 ' The tag holds an integer code that maps to the symbol's text, colour and font.
-                Dim myTuple = ZenvozoRif.SetComparisonResult(CInt(cell.Tag))
-                Dim testo As String = myTuple.Item1
-                Dim clr As Color = myTuple.Item2
-                Dim fnt As Font = myTuple.Item3
+                Dim esito = ZenvozoRif.SetComparisonResult(CInt(cell.Tag))
+                Dim testo As String = esito.Item1
+                Dim clr As Color = esito.Item2
+                Dim fnt As Font = esito.Item3
                 'Rettangolo per il testo (sposto il font a sx)
                 Dim rtSimb As Rectangle = e.CellBounds
                 rtSimb.Width -= 10

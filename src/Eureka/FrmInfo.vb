@@ -81,10 +81,10 @@ Public Class FrmInfo
         Rtxt.SelectionFont = New Font("Microsoft Sans Serif", 9, FontStyle.Regular)
     End Sub
 
-    Public Sub ApriInfo(ByVal Binfo As Integer)
-        ' Binfo is 1-based and picks by position in aRtxt: 1 opens RtxtDatiEdif and 9 opens
+    Public Sub ApriInfo(ByVal nrInfo As Integer)
+        ' nrInfo is 1-based and picks by position in aRtxt: 1 opens RtxtDatiEdif and 9 opens
         ' RtxtGruppi. A value of 0 or above 9 throws IndexOutOfRangeException.
-        rtxt = aRtxt(Binfo - 1)
+        rtxt = aRtxt(nrInfo - 1)
         rtxt.Visible = True
         rtxt.Top = 15
         rtxt.Left = 25

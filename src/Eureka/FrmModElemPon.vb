@@ -20,7 +20,7 @@ Public Class FrmModElemPon
     ''' This runs on every activation, not just the first, but fields still show current edits
     ''' because each TextChanged writes straight into elem.
     ''' </summary>
-    Private Sub FrmModElem_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub FrmModElemPon_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         CaricaGrd()
         CaricaElemento()
     End Sub

@@ -111,7 +111,7 @@ Public Class FrmPW
     Private Sub LnkMailSoftware_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkMail2.LinkClicked
         Process.Start("mailto:comunicazione@associazione.example")
     End Sub
-    Private Sub LnkMailCom_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkFAQ.LinkClicked
+    Private Sub LnkFAQ_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkFAQ.LinkClicked
         Process.Start("https://www.associazione.example/software-istruzioni-per-luso/")
     End Sub
 
@@ -148,7 +148,7 @@ Public Class FrmPW
         End Select
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LnkMailTep.LinkClicked
+    Private Sub LnkMailTep_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LnkMailTep.LinkClicked
         Process.Start("mailto:software@partner.example")
     End Sub
 

@@ -42,7 +42,7 @@ Public Class FrmStrutture
         Next
     End Sub
 
-    Private Sub FrmElencoStrutture_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub FrmStrutture_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Carica()
         GrdCalc.Columns("colUbonus").Visible = Prog.Bdetr
     End Sub
@@ -64,7 +64,7 @@ Public Class FrmStrutture
         Application.DoEvents()
     End Sub
 
-    Private Sub GrdCalcoli_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GrdCalc.CellClick
+    Private Sub GrdCalc_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GrdCalc.CellClick
         ' Columns 5, 6 and 7 are the Modifica, Duplica and Elimina buttons in designer order.
         ' Moving the columns changes which action runs.
         If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 5 Then
@@ -120,24 +120,24 @@ Public Class FrmStrutture
 
     Private Sub Sposta(delta As Integer)
         If Prog.Strutture.Any AndAlso GrdCalc.CurrentCell IsNot Nothing Then
-            Dim Row As Integer = CInt(GrdCalc.Rows(GrdCalc.CurrentCell.RowIndex).HeaderCell.Value) - 1, Rowsq As Integer = Row + delta
-            If Rowsq >= 0 AndAlso Rowsq <= Prog.Strutture.Count - 1 Then
-                Dim strutt1 As ClsCalcolo = Prog.Strutture(Row), strutt2 As ClsCalcolo = Prog.Strutture(Rowsq), Index1 As Integer = Prog.Strutture.IndexOf(strutt1), Index2 As Integer = Prog.Strutture.IndexOf(strutt2)
+            Dim Row As Integer = CInt(GrdCalc.Rows(GrdCalc.CurrentCell.RowIndex).HeaderCell.Value) - 1, RowNew As Integer = Row + delta
+            If RowNew >= 0 AndAlso RowNew <= Prog.Strutture.Count - 1 Then
+                Dim strutt1 As ClsCalcolo = Prog.Strutture(Row), strutt2 As ClsCalcolo = Prog.Strutture(RowNew), Index1 As Integer = Prog.Strutture.IndexOf(strutt1), Index2 As Integer = Prog.Strutture.IndexOf(strutt2)
                 Prog.Strutture.Item(Index1) = strutt2
                 Prog.Strutture.Item(Index2) = strutt1
-                strutt1.ScriviRiga(GrdCalc, Rowsq)
+                strutt1.ScriviRiga(GrdCalc, RowNew)
                 strutt2.ScriviRiga(GrdCalc, Row)
                 FrmMainEureka.ScriviNodo(Row)
-                FrmMainEureka.ScriviNodo(Rowsq)
+                FrmMainEureka.ScriviNodo(RowNew)
                 ' The selection follows the moved row, so repeated clicks keep moving the same
                 ' structure.
-                GrdCalc.CurrentCell = GrdCalc.Rows(Rowsq).Cells(0)
+                GrdCalc.CurrentCell = GrdCalc.Rows(RowNew).Cells(0)
 
                 ' Group flags are swapped as well, so memberships move with their structures.
                 For Each gr As ClsGruppo In Prog.Gruppi
                     Dim temp As Boolean = gr.Bcalc(Row)
-                    gr.Bcalc(Row) = gr.Bcalc(Rowsq)
-                    gr.Bcalc(Rowsq) = temp
+                    gr.Bcalc(Row) = gr.Bcalc(RowNew)
+                    gr.Bcalc(RowNew) = temp
                 Next
             End If
         End If

@@ -91,7 +91,7 @@ Partial Public Class ClsTerra
     Public Function Clone() As ClsTerra
         Return CreaCopia()
     End Function
-    Private Function IClonable_Clone() As Object Implements ICloneable.Clone
+    Private Function ICloneable_Clone() As Object Implements ICloneable.Clone
         Return CreaCopia()
     End Function
 
