@@ -5,7 +5,7 @@ Public Class ClsCalcolo
     Private mDescr As String
     Private mOrient As Integer = 1
     Private mTipoAmbNrisc As Byte
-    Private mBtr As Double = 1.0F
+    Private mBtr As Double = 1.0
     Private mBptSerr As Boolean = False
     Private mbIso As Boolean
     Public Elementi As New List(Of ClsElemento)

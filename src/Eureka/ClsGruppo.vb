@@ -45,38 +45,32 @@ Public Class ClsGruppo
     End Property
     Private ReadOnly Property Area As Double
         Get
-            Dim r = Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.Area)
-            Return r
+            Return Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.Area)
         End Get
     End Property
     Private ReadOnly Property AreaOpa As Double
         Get
-            Dim r = Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.AreaOpa)
-            Return r
+            Return Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.AreaOpa)
         End Get
     End Property
     Private ReadOnly Property HtOpa As Double
         Get
-            Dim r = Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.HtOpa)
-            Return r
+            Return Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.HtOpa)
         End Get
     End Property
     Private ReadOnly Property HtFin As Double
         Get
-            Dim r = Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.HtFin)
-            Return r
+            Return Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.HtFin)
         End Get
     End Property
     Private ReadOnly Property HtPon As Double
         Get
-            Dim r = Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.HtPon)
-            Return r
+            Return Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.HtPon)
         End Get
     End Property
     Private ReadOnly Property HtPonTab As Double
         Get
-            Dim r = Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.HtPonTab)
-            Return r
+            Return Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.HtPonTab)
         End Get
     End Property
     Private ReadOnly Property Ht As Double
@@ -93,8 +87,7 @@ Public Class ClsGruppo
             If Area = 0 Then
                 Return 0
             Else
-                Dim r = Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.H1T * calc.Area) / Area
-                Return r
+                Return Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.H1T * calc.Area) / Area
             End If
         End Get
     End Property
@@ -107,8 +100,7 @@ Public Class ClsGruppo
             If AreaOpa = 0 Then
                 Return 0
             Else
-                Dim r = Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.Uconfr * calc.AreaOpa) / AreaOpa
-                Return r
+                Return Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.Uconfr * calc.AreaOpa) / AreaOpa
             End If
         End Get
     End Property
@@ -117,8 +109,7 @@ Public Class ClsGruppo
             If AreaOpa = 0 Then
                 Return 0
             Else
-                Dim r = Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.Usc * calc.AreaOpa) / AreaOpa
-                Return r
+                Return Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.Usc * calc.AreaOpa) / AreaOpa
             End If
         End Get
     End Property
@@ -127,8 +118,7 @@ Public Class ClsGruppo
             If AreaOpa = 0 Then
                 Return 0
             Else
-                Dim r = Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.Upt * calc.AreaOpa) / AreaOpa
-                Return r
+                Return Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.Upt * calc.AreaOpa) / AreaOpa
             End If
         End Get
     End Property
@@ -159,8 +149,7 @@ Public Class ClsGruppo
             If AreaOpa = 0 Then
                 Return 0
             Else
-                Dim r = Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.UptLim * calc.AreaOpa) / AreaOpa
-                Return r
+                Return Prog.Strutture.Where(Function(x, i) Bcalc(i)).Sum(Function(calc) calc.UptLim * calc.AreaOpa) / AreaOpa
             End If
         End Get
     End Property

@@ -107,7 +107,7 @@ Public Class ClsPonteTermico
         End Get
     End Property
     Public Function Clone() As ClsInvolucro Implements IPon.Clone
-        Return CType(CreaCopia(), ClsPonteTermico)
+        Return CreaCopia()
     End Function
     Public Property Cat As String
         Get

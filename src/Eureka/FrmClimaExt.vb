@@ -111,11 +111,10 @@ Public Class FrmClimaExt
         ' The province itself is inserted as the first row, ahead of its confProv reference
         ' provinces, so it is always offered. cboProv2 has no ValueMember, so rows are read
         ' through "testo".
-        Dim drP = DirectCast(cboProv.SelectedItem, DataRowView)
         Dim drP0 = dtProv.NewRow
-        drP0("sigla") = drP.Item("sigla")
-        drP0("prov") = drP.Item("prov")
-        drP0("testo") = drP.Item("testo")
+        drP0("sigla") = dr.Item("sigla")
+        drP0("prov") = dr.Item("prov")
+        drP0("testo") = dr.Item("testo")
         dtProv.Rows.InsertAt(drP0, 0)
         With cboProv2
             .DisplayMember = "testo"

@@ -131,7 +131,7 @@ Public Class FrmModElemFin
 
     Private Sub BtnInfo_Click(sender As Object, e As EventArgs) Handles BtnInfo.Click
 
-        My.Forms.FrmInfo.ApriInfo(CByte(elem.Tipo + 3))
+        FrmInfo.ApriInfo(elem.Tipo + 3)
 
     End Sub
 

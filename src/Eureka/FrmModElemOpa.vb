@@ -108,6 +108,6 @@ Public Class FrmModElemOpa
     End Sub
 
     Private Sub BtnInfo_Click(sender As Object, e As EventArgs) Handles BtnInfo.Click
-        FrmInfo.ApriInfo(CByte(elem.Tipo + 3))
+        FrmInfo.ApriInfo(elem.Tipo + 3)
     End Sub
 End Class

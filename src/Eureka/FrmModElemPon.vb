@@ -117,7 +117,7 @@ Public Class FrmModElemPon
     End Sub
 
     Private Sub BtnInfo_Click(sender As Object, e As EventArgs) Handles BtnInfo.Click
-        FrmInfo.ApriInfo(CByte(elem.Tipo + 3))
+        FrmInfo.ApriInfo(elem.Tipo + 3)
     End Sub
 
 End Class

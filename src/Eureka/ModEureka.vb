@@ -1,5 +1,4 @@
 Imports it.zenvozo.base
-Imports System.Linq.Enumerable
 
 Module ModEureka
     'colore del programma
@@ -50,7 +49,7 @@ Module ModEureka
                     "Ristrutturazione importante di 2° livello",
                     "Riqualificazione energetica"}
         ' Indexes 0 to 4 are valid; anything else returns an empty string.
-        If index < 0 OrElse index > Count(listaTipi) - 1 Then Return ""
+        If index < 0 OrElse index > listaTipi.Length - 1 Then Return ""
         Return listaTipi(index)
     End Function
 

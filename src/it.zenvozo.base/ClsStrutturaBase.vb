@@ -117,7 +117,7 @@ Public Class ClsStrutturaBase(Of TParete As {ClsInvolucro, ClsInvolucro.IOpa},
         tbHT.AddColumn("7.2cm").Format.Alignment = ParagraphAlignment.Center
         ' The fourth column has no borders, so the merged chart cell sits beside the table as open
         ' space.
-        tbHT.Columns(4 - 1).Borders.Width = 0
+        tbHT.Columns(3).Borders.Width = 0
         tbHT.Rows.Height = "0.65cm"
         ' Fixed row heights keep the merged cell at 4 x 0.65 = 2.6 cm.
         tbHT.Rows.HeightRule = RowHeightRule.Exactly
@@ -127,7 +127,7 @@ Public Class ClsStrutturaBase(Of TParete As {ClsInvolucro, ClsInvolucro.IOpa},
             ' The chart colour is copied into a MigraDoc colour through its RGB parts, so any
             ' alpha is dropped.
             .Item(1).Shading.Color = Color.FromRgb(ZenvozoGraf.colPan.R, ZenvozoGraf.colPan.G, ZenvozoGraf.colPan.B)
-            .Item(1).AddParagraph((Me.HtOpa).ToString("0.00"))
+            .Item(1).AddParagraph(Me.HtOpa.ToString("0.00"))
             ' For example, HtOpa 30 and Ht 120 give "25.0%". Both formats use the current
             ' culture's decimal separator.
             .Item(2).AddParagraph((100 * Me.HtOpa / Me.Ht).ToString("0.0") & "%")
@@ -136,23 +136,23 @@ Public Class ClsStrutturaBase(Of TParete As {ClsInvolucro, ClsInvolucro.IOpa},
         With tbHT.AddRow
             .Item(0).AddParagraph("H elementi trasparenti [W/K]")
             .Item(1).Shading.Color = Color.FromRgb(ZenvozoGraf.colApollo.R, ZenvozoGraf.colApollo.G, ZenvozoGraf.colApollo.B)
-            .Item(1).AddParagraph((Me.HtFin).ToString("0.00"))
+            .Item(1).AddParagraph(Me.HtFin.ToString("0.00"))
             .Item(2).AddParagraph((100 * Me.HtFin / Me.Ht).ToString("0.0") & "%")
         End With
 
         With tbHT.AddRow
             .Item(0).AddParagraph("H ponti termici [W/K]")
             .Item(1).Shading.Color = Color.FromRgb(ZenvozoGraf.colIris.R, ZenvozoGraf.colIris.G, ZenvozoGraf.colIris.B)
-            .Item(1).AddParagraph((Me.HtPon).ToString("0.00"))
+            .Item(1).AddParagraph(Me.HtPon.ToString("0.00"))
             .Item(2).AddParagraph((100 * Me.HtPon / Me.Ht).ToString("0.0") & "%")
         End With
 
         With tbHT.AddRow
             .Item(0).AddParagraph("H totale [W/K]")
-            .Item(1).AddParagraph((Me.Ht).ToString("0.00")).Format.Font.Bold = True
+            .Item(1).AddParagraph(Me.Ht.ToString("0.00")).Format.Font.Bold = True
         End With
         'merge delle celle sulla quarta colonna e aggiungo la torta
-        tbHT.Rows(1 - 1).Cells(4 - 1).MergeDown = 3
+        tbHT.Rows(0).Cells(3).MergeDown = 3
         'torta
 
         Dim chrt As New Chart With {.Width = 250, .Height = 250}
@@ -160,7 +160,7 @@ Public Class ClsStrutturaBase(Of TParete As {ClsInvolucro, ClsInvolucro.IOpa},
         Me.DisegnaHT(chrt)
         ' The image goes into the first row's fourth cell, which is merged down over the three
         ' rows below, so the pie spans the whole table height.
-        ZenvozoRtfRep.AddImageToParagraph(ZenvozoRtfRep.ChartToImage(chrt), tbHT.Rows(0).Cells(4 - 1).AddParagraph, 2.5, ParagraphAlignment.Center)
+        ZenvozoRtfRep.AddImageToParagraph(ZenvozoRtfRep.ChartToImage(chrt), tbHT.Rows(0).Cells(3).AddParagraph, 2.5, ParagraphAlignment.Center)
         chrt.Dispose()
 
 
