@@ -277,7 +277,7 @@ Public Class ClsElementoOpaco
         ' list.
         With cmd.Parameters
             .AddWithValue("@IDelem", IDelem)
-            .AddWithValue("@tipo", 1)
+            .AddWithValue("@tipo", Tipo)
             .AddWithValue("@descr", Descr)
             .AddWithValue("@orient", Orient)
             .AddWithValue("@Uante", Uante)
@@ -297,7 +297,7 @@ Public Class ClsElementoOpaco
         With cmd.Parameters
             .AddWithValue("@IDcalc", IDcalc)
             .AddWithValue("@IDelem", IDelem)
-            .AddWithValue("@tipo", 1)
+            .AddWithValue("@tipo", Tipo)
             .AddWithValue("@descr", Descr)
             .AddWithValue("@descrZo", DescrZo)
             .AddWithValue("@U", U)

@@ -190,7 +190,7 @@ Public Class ClsElementoTrasparente
         }
         With cmd.Parameters
             .AddWithValue("@IDelem", IDelem)
-            .AddWithValue("@tipo", 2)
+            .AddWithValue("@tipo", Tipo)
             .AddWithValue("@descr", Descr)
             .AddWithValue("@U", Uw)
             .AddWithValue("@A", Aw)
@@ -204,7 +204,7 @@ Public Class ClsElementoTrasparente
         With cmd.Parameters
             .AddWithValue("@IDcalc", IDcalc)
             .AddWithValue("@IDelem", IDelem)
-            .AddWithValue("@tipo", 2)
+            .AddWithValue("@tipo", Tipo)
             .AddWithValue("@descr", Descr)
             .AddWithValue("@descrZo", DescrZo)
             .AddWithValue("@U", Uw)

@@ -243,7 +243,7 @@ Public Class ClsPonteTermico
                          & "VALUES (@IDelem, @tipo, @descr, @PsiI, @PsiE, @cat, @bPosiso)"
         With cmdI.Parameters
             .AddWithValue("@IDelem", IDelem)
-            .AddWithValue("@tipo", 3)
+            .AddWithValue("@tipo", Tipo)
             .AddWithValue("@descr", Descr)
             .AddWithValue("@PsiI", PsiI)
             .AddWithValue("@PsiE", PsiE)
@@ -259,7 +259,7 @@ Public Class ClsPonteTermico
             With .Parameters
                 .AddWithValue("@IDcalc", IDcalc)
                 .AddWithValue("@IDelem", IDelem)
-                .AddWithValue("@tipo", 3)
+                .AddWithValue("@tipo", Tipo)
                 .AddWithValue("@descr", Descr)
                 .AddWithValue("@descrZo", DescrZo)
                 .AddWithValue("@PsiI", PsiI)
